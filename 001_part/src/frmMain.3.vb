@@ -1,0 +1,12 @@
+Imports System.Data.OleDb
+Imports ADODB
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " Windows 窗体设计器生成的代码 "
+
+
+#End Region
+
+End Class
