@@ -2,7 +2,7 @@ Option Strict Off
 Option Explicit On
 Imports System.Xml
 ''' <summary>
-''' Reads release details from an online XML file. The fields stay empty until Connect reads them,
+''' Reads release details from an online XML file. The fields stay empty until CanConnect reads them,
 ''' and the getters return them as they are.
 ''' </summary>
 Public Class CheckUpdate
@@ -13,7 +13,7 @@ Public Class CheckUpdate
     Private boolConnect As Boolean = False
 
     '******************************************************
-    '函 数 名：Connect
+    '函 数 名：CanConnect
     '日    期：2004年2月13日
     '功    能：链接Web，取得数据
     '说    明：此函数应用于链接web网站，取得xml文件的数据
@@ -22,9 +22,9 @@ Public Class CheckUpdate
     '
     '******************************************************
 
-    Public Function Connect() As Boolean
+    Public Function CanConnect() As Boolean
         Try
-            Dim xtrXmlText As New XmlTextReader("http://updates.example/grlc/grlcUpdate.xml")
+            Dim xtrXmlText As New XmlTextReader(Configuration.ConfigurationManager.AppSettings("UpdateUrl"))
             ' Stops the reader from fetching external DTDs or entities.
             xtrXmlText.XmlResolver = Nothing
             Dim blnVersion As Boolean = False

@@ -1,0 +1,79 @@
+Imports System.Reflection
+Imports System.Threading
+
+''' <summary>
+''' Runs a test body on its own STA thread with a time limit, and answers the modal dialogs it
+''' opens: each reply is a button text ("OK", "Yes", "No", "Cancel") or an Action(Of Form).
+''' Messages holds what each dialog said (a message box's text, else the form's title).
+''' </summary>
+Public Module Ui
+    Public Messages As New List(Of String)
+    Private replies As New Queue(Of Object)
+    Private answered As New Dictionary(Of Form, Integer)
+    Private count As Integer
+
+    Public Sub Run(ByVal body As Action, ByVal ParamArray answers() As Object)
+        Messages.Clear()
+        answered.Clear()
+        count = 0
+        replies = New Queue(Of Object)(answers)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Dim timer As New Timer With {.Interval = 100}
+                                AddHandler timer.Tick, AddressOf Answer
+                                timer.Start()
+                                Try
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                                timer.Dispose()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        If Not t.Join(60000) Then Throw New TimeoutException("test body did not finish; dialogs: " & String.Join(" | ", Messages))
+        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ' A form is answered again only after another dialog has been answered since (a login
+    ' form shown again after its error message, say).
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
+            Dim f As Form = Application.OpenForms(i)
+            If Not f.Modal OrElse Not f.Visible Then Continue For
+            If answered.ContainsKey(f) AndAlso answered(f) = count - 1 Then Return
+            answered(f) = count
+            count += 1
+            Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+            Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+            If replies.Count = 0 Then
+                Messages.Add("(unexpected dialog, closed)")
+                f.Close()
+                Return
+            End If
+            Dim reply As Object = replies.Dequeue()
+            If TypeOf reply Is Action(Of Form) Then
+                f.BeginInvoke(reply, f)
+            Else
+                f.BeginInvoke(New Action(Sub() Click(f, CStr(reply))))
+            End If
+            Return
+        Next
+    End Sub
+
+    ''' <summary>Clicks the button (any IButtonControl) whose text or name is given.</summary>
+    Public Sub Click(ByVal parent As Control, ByVal textOrName As String)
+        Dim b As Control = Find(parent, textOrName)
+        If b Is Nothing Then Throw New ArgumentException("no button " & textOrName & " on " & parent.Text)
+        CType(b, IButtonControl).PerformClick()
+    End Sub
+
+    Public Function Find(ByVal parent As Control, ByVal textOrName As String) As Control
+        For Each c As Control In parent.Controls
+            If TypeOf c Is IButtonControl AndAlso (c.Text.Replace("&", "") = textOrName OrElse c.Name = textOrName) Then Return c
+            Dim inner As Control = Find(c, textOrName)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+End Module
