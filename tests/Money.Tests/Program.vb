@@ -3,19 +3,23 @@ Imports 个人理财
 
 ''' <summary>
 ''' Starts the main program the way its Sub Main does, on a fresh copy of the database: the
-''' first call keeps the database test.sh made as the pristine copy. Call inside Ui.Run, with
-''' a Login reply first among the answers.
+''' first call keeps the database test.sh made as the pristine copy, and the setup SQL runs on
+''' the copy before the program opens it. Call inside Ui.Run, with a Login reply first among
+''' the answers.
 ''' </summary>
 Public Module Program
     Public ReadOnly Folder As String = Application.StartupPath
     Public ReadOnly Database As String = Path.Combine(Folder, "Money.ZensaZo")
 
-    Public Function OpenMain() As frmMain
+    Public Function OpenMain(ByVal ParamArray setup() As String) As frmMain
         CloseDB()
         Dim pristine As String = Database & ".orig"
         If Not File.Exists(pristine) Then File.Copy(Database, pristine)
         File.Copy(pristine, Database, True)
         File.Delete(Path.Combine(Folder, "UserInfo.xml"))
+        For Each sql As String In setup
+            Scalar(sql)
+        Next
         Dim frm As New frmMain
         frm.Show()
         Return frm
