@@ -318,6 +318,8 @@ Namespace DevExpress.XtraBars
 
         Friend Sub Arrange(ByVal caption As String)
             Label.Text = caption : Label.Visible = ShowCaption
+            ' one text line high on a bar (a radio group lays its items out in a row)
+            If Editor.Height > Editor.Font.Height + 10 Then Editor.Height = Editor.Font.Height + 10
             Dim x = If(ShowCaption, Label.PreferredWidth + 3, 0)
             Dim h = Math.Max(Editor.Height, Label.PreferredHeight)
             Label.Location = New Point(0, (h - Label.PreferredHeight) \ 2)
@@ -499,7 +501,9 @@ Namespace DevExpress.XtraBars
             End Get
             Set(ByVal value As Control)
                 _form = value
-                If value IsNot Nothing Then AddHandler value.HandleCreated, Sub() Build()
+                If value Is Nothing Then Return
+                AddHandler value.HandleCreated, Sub() Build()
+                If value.IsHandleCreated Then Build()
             End Set
         End Property
 

@@ -23,7 +23,7 @@ Namespace DevExpress.XtraEditors
                 End If
                 x += images.ImageSize.Width + 3
             End If
-            TextRenderer.DrawText(e.Graphics, text, font, New Rectangle(x, e.Bounds.Y, Math.Max(0, e.Bounds.Right - x), e.Bounds.Height), e.ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.Left)
+            TextRenderer.DrawText(e.Graphics, text, font, New Rectangle(x, e.Bounds.Y, Math.Max(0, e.Bounds.Right - x), e.Bounds.Height), e.ForeColor, TextFormatFlags.VerticalCenter Or TextFormatFlags.SingleLine Or TextFormatFlags.EndEllipsis)
             e.DrawFocusRectangle()
         End Sub
     End Module
@@ -107,36 +107,108 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ' A one-line text box whose drop-down button (or Alt+Down) opens a larger memo box for the whole text.
-    Public Class MemoExEdit
+    ' A text box with a drop-down button (or Alt+Down, F4) that opens a popup below it; the base of
+    ' MemoExEdit and DateEdit. The popup closes on Escape and on a click outside it.
+    Public MustInherit Class PopupBaseEdit
         Inherits UserControl
-        Private ReadOnly box As TextEdit
+        Protected ReadOnly box As TextEdit
         Private ReadOnly dropButton As New Button
+        Private popup As Form
         Public Event EditValueChanged As EventHandler
+
+        Protected Sub New(ByVal item As RepositoryItemTextEdit)
+            box = New TextEdit(item)
+            Size = New Size(100, box.Height)
+            box.Multiline = True : box.WordWrap = False : box.Dock = DockStyle.Fill
+            dropButton.Width = 16 : dropButton.Dock = DockStyle.Right : dropButton.TabStop = False
+            Controls.Add(box) : Controls.Add(dropButton)
+            AddHandler dropButton.Paint, Sub(s, e) PaintGlyph(e.Graphics, dropButton.ClientRectangle)
+            AddHandler dropButton.Click, Sub() If popup Is Nothing Then ShowPopup() Else ClosePopup()
+            AddHandler box.KeyDown, Sub(s, e)
+                                        If (e.Alt AndAlso e.KeyCode = Keys.Down) OrElse e.KeyCode = Keys.F4 Then ShowPopup() : e.Handled = True
+                                    End Sub
+        End Sub
+
+        Protected Sub OnEditValueChanged()
+            RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+        End Sub
+
+        Protected Overridable Sub PaintGlyph(ByVal g As Graphics, ByVal r As Rectangle)
+            Dim x As Integer = r.Width \ 2, y As Integer = r.Height \ 2
+            g.FillPolygon(SystemBrushes.ControlText, New Point() {New Point(x - 4, y - 2), New Point(x + 4, y - 2), New Point(x, y + 2)})
+        End Sub
+
+        Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
+            MyBase.OnGotFocus(e)
+            box.Focus()
+        End Sub
+
+        ' The control shown in the popup, made anew each time it opens.
+        Protected MustOverride Function CreatePopupControl() As Control
+        Protected Overridable Sub OnPopupClosed(ByVal content As Control)
+        End Sub
+
+        Public Sub ShowPopup()
+            If popup IsNot Nothing Then Return
+            Dim content As Control = CreatePopupControl()
+            popup = New Form
+            popup.FormBorderStyle = FormBorderStyle.None : popup.ShowInTaskbar = False
+            popup.StartPosition = FormStartPosition.Manual
+            popup.Bounds = New Rectangle(PointToScreen(New Point(0, Height)), content.Size)
+            content.Dock = DockStyle.Fill
+            popup.Controls.Add(content)
+            AddHandler content.KeyDown, Sub(s, e)
+                                            If e.KeyCode = Keys.Escape Then ClosePopup()
+                                        End Sub
+            Dim closer As New PopupCloser(Me)
+            Application.AddMessageFilter(closer)
+            AddHandler popup.Deactivate, Sub() ClosePopup()
+            AddHandler popup.FormClosed, Sub()
+                                             Application.RemoveMessageFilter(closer)
+                                             OnPopupClosed(content)
+                                         End Sub
+            popup.Show(FindForm())
+            content.Focus()
+        End Sub
+
+        Public Sub ClosePopup()
+            Dim p As Form = popup
+            popup = Nothing
+            If p IsNot Nothing Then p.Close()
+        End Sub
+
+        ' Closes the popup when a mouse button goes down outside it and its button (also where no
+        ' window manager reports deactivation).
+        Private Class PopupCloser
+            Implements IMessageFilter
+            Private ReadOnly owner As PopupBaseEdit
+            Public Sub New(ByVal owner As PopupBaseEdit)
+                Me.owner = owner
+            End Sub
+            Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
+                If m.Msg = &H201 OrElse m.Msg = &H204 OrElse m.Msg = &HA1 Then
+                    Dim c As Control = Control.FromHandle(m.HWnd)
+                    If c Is Nothing OrElse (c IsNot owner.dropButton AndAlso c.FindForm() IsNot owner.popup) Then owner.ClosePopup()
+                End If
+                Return False
+            End Function
+        End Class
+    End Class
+
+    ' A one-line text box whose drop-down opens a larger memo box for the whole text.
+    Public Class MemoExEdit
+        Inherits PopupBaseEdit
 
         Public Sub New()
             Me.New(New RepositoryItemMemoExEdit)
         End Sub
 
         Public Sub New(ByVal item As RepositoryItemTextEdit)
-            box = New TextEdit(item)
-            Size = New Size(100, box.Height)
-            box.Multiline = True : box.WordWrap = False : box.Dock = DockStyle.Fill
-            dropButton.Width = 18 : dropButton.Dock = DockStyle.Right : dropButton.TabStop = False
-            Controls.Add(box) : Controls.Add(dropButton)
-            AddHandler dropButton.Paint, Sub(s, e)
-                                             For i As Integer = -1 To 1
-                                                 e.Graphics.FillRectangle(SystemBrushes.ControlText, dropButton.Width \ 2 + 4 * i - 1, dropButton.Height \ 2, 2, 2)
-                                             Next
-                                         End Sub
-            AddHandler dropButton.Click, Sub() ShowPopup()
+            MyBase.New(item)
             AddHandler box.TextChanged, Sub(s, e)
                                             OnTextChanged(e)
-                                            RaiseEvent EditValueChanged(Me, e)
+                                            OnEditValueChanged()
                                         End Sub
-            AddHandler box.KeyDown, Sub(s, e)
-                                        If e.Alt AndAlso e.KeyCode = Keys.Down Then ShowPopup() : e.Handled = True
-                                    End Sub
         End Sub
 
         Public ReadOnly Property Properties As RepositoryItemTextEdit
@@ -163,50 +235,22 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Protected Overrides Sub OnGotFocus(ByVal e As EventArgs)
-            MyBase.OnGotFocus(e)
-            box.Focus()
+        Protected Overrides Sub PaintGlyph(ByVal g As Graphics, ByVal r As Rectangle)
+            For i As Integer = -1 To 1
+                g.FillRectangle(SystemBrushes.ControlText, r.Width \ 2 + 4 * i - 1, r.Height \ 2, 2, 2)
+            Next
         End Sub
 
-        ' Shows the whole text in a memo box below the editor; the text is taken back when it closes.
-        Public Sub ShowPopup()
-            Dim popup As New Form
-            popup.FormBorderStyle = FormBorderStyle.None : popup.ShowInTaskbar = False
-            popup.StartPosition = FormStartPosition.Manual
-            popup.Bounds = New Rectangle(PointToScreen(New Point(0, Height)), New Size(Math.Max(Width, 200), 120))
+        Protected Overrides Function CreatePopupControl() As Control
             Dim memo As New TextBox
             memo.Multiline = True : memo.AcceptsReturn = True : memo.ScrollBars = ScrollBars.Vertical
-            memo.Dock = DockStyle.Fill : memo.Text = Text
-            popup.Controls.Add(memo)
-            AddHandler memo.KeyDown, Sub(s, e)
-                                         If e.KeyCode = Keys.Escape Then popup.Close()
-                                     End Sub
-            Dim closer As New PopupCloser(popup)
-            Application.AddMessageFilter(closer)
-            AddHandler popup.Deactivate, Sub() popup.Close()
-            AddHandler popup.FormClosed, Sub()
-                                             Application.RemoveMessageFilter(closer)
-                                             Text = memo.Text
-                                         End Sub
-            popup.Show(FindForm())
-            memo.Focus()
-        End Sub
+            memo.Text = Text : memo.Size = New Size(Math.Max(Width, 200), 120)
+            Return memo
+        End Function
 
-        ' Closes the popup when a mouse button goes down outside it (also where no window manager reports deactivation).
-        Private Class PopupCloser
-            Implements IMessageFilter
-            Private ReadOnly popup As Form
-            Public Sub New(ByVal popup As Form)
-                Me.popup = popup
-            End Sub
-            Public Function PreFilterMessage(ByRef m As Message) As Boolean Implements IMessageFilter.PreFilterMessage
-                If m.Msg = &H201 OrElse m.Msg = &H204 OrElse m.Msg = &HA1 Then
-                    Dim c As Control = Control.FromHandle(m.HWnd)
-                    If c Is Nothing OrElse c.FindForm() IsNot popup Then popup.Close()
-                End If
-                Return False
-            End Function
-        End Class
+        Protected Overrides Sub OnPopupClosed(ByVal content As Control)
+            Text = content.Text
+        End Sub
     End Class
 
     ' A number box: EditValue is the Decimal that Text shows.
@@ -237,27 +281,35 @@ Namespace DevExpress.XtraEditors
         End Sub
     End Class
 
-    ' A date picker: EditValue is the picked Date (Nothing while none is picked), Text it as yyyy-MM-dd.
+    ' A date box: EditValue is the Date (Nothing while none is given), Text it as yyyy-MM-dd; the
+    ' drop-down shows a month to pick from. Typed text is taken on leaving the box; Delete clears a
+    ' box that takes no typing (TextEditStyle other than Standard).
     Public Class DateEdit
-        Inherits DateTimePicker
-        Private ReadOnly _properties As RepositoryItemDateEdit
+        Inherits PopupBaseEdit
         Private _editValue As Object
-        Private setting As Boolean
-        Public Event EditValueChanged As EventHandler
 
         Public Sub New()
             Me.New(New RepositoryItemDateEdit)
         End Sub
 
         Public Sub New(ByVal item As RepositoryItemDateEdit)
-            _properties = item
-            Format = DateTimePickerFormat.Custom
-            ShowEditValue()
+            MyBase.New(item)
+            AddHandler item.PropertyChanged, Sub() ApplyStyle()
+            ApplyStyle()
+            AddHandler box.Leave, Sub() If Not box.ReadOnly Then Text = box.Text
+            AddHandler box.KeyDown, Sub(s, e)
+                                        If e.KeyCode = Keys.Delete AndAlso box.ReadOnly Then EditValue = Nothing
+                                    End Sub
+        End Sub
+
+        Private Sub ApplyStyle()
+            box.ReadOnly = Properties.TextEditStyle <> TextEditStyles.Standard
+            box.BackColor = SystemColors.Window
         End Sub
 
         Public ReadOnly Property Properties As RepositoryItemDateEdit
             Get
-                Return _properties
+                Return CType(box.Properties, RepositoryItemDateEdit)
             End Get
         End Property
 
@@ -269,9 +321,10 @@ Namespace DevExpress.XtraEditors
                 If TypeOf value Is DBNull OrElse (TypeOf value Is String AndAlso Trim(CStr(value)) = "") Then value = Nothing
                 If value IsNot Nothing AndAlso Not TypeOf value Is Date Then value = CDate(value)
                 If value IsNot Nothing AndAlso CDate(value) = Date.MinValue Then value = Nothing
+                Dim changed As Boolean = Not Object.Equals(_editValue, value)
                 _editValue = value
-                ShowEditValue()
-                RaiseEvent EditValueChanged(Me, EventArgs.Empty)
+                box.Text = Text
+                If changed Then OnEditValueChanged()
             End Set
         End Property
 
@@ -284,43 +337,128 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
+        ' Setting text that is no date keeps the date it had.
         Public Overrides Property Text As String
             Get
                 Return If(_editValue Is Nothing, "", CDate(_editValue).ToString("yyyy-MM-dd"))
             End Get
             Set(ByVal value As String)
-                EditValue = value
+                Dim d As Date
+                If String.IsNullOrEmpty(Trim(value)) Then
+                    EditValue = Nothing
+                ElseIf Date.TryParse(value, d) Then
+                    EditValue = d
+                Else
+                    box.Text = Text
+                End If
             End Set
         End Property
 
-        ' Delete clears the date; closing the calendar picks the date shown even when it did not change.
+        Protected Overrides Function CreatePopupControl() As Control
+            Dim grid As New CalendarGrid(If(_editValue Is Nothing, Date.Today, CDate(_editValue)))
+            AddHandler grid.Picked, Sub()
+                                        EditValue = grid.Selected
+                                        ClosePopup()
+                                    End Sub
+            Return grid
+        End Function
+    End Class
+
+    ' One month of days to pick from: the arrows in the title row page the months; a click, or
+    ' Enter after the arrow keys, picks a day.
+    Friend Class CalendarGrid
+        Inherits Control
+        Private Const Cols As Integer = 7
+        Private ReadOnly cellW, cellH As Integer
+        Private _selected As Date
+        Public Event Picked As EventHandler
+
+        Public Sub New(ByVal selected As Date)
+            SetStyle(ControlStyles.Selectable Or ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or ControlStyles.UserPaint, True)
+            BackColor = SystemColors.Window
+            _selected = selected.Date
+            cellW = Font.Height * 2 : cellH = Font.Height + 6
+            Size = New Size(cellW * Cols + 2, cellH * 8 + 2)
+        End Sub
+
+        Public ReadOnly Property Selected As Date
+            Get
+                Return _selected
+            End Get
+        End Property
+
+        Private ReadOnly Property FirstCell As Date
+            Get
+                Dim first As New Date(_selected.Year, _selected.Month, 1)
+                Return first.AddDays(-CInt(first.DayOfWeek))
+            End Get
+        End Property
+
+        Private Sub MoveTo(ByVal d As Date)
+            If d < New Date(1753, 1, 1) OrElse d > New Date(9998, 12, 31) Then Return
+            _selected = d : Invalidate()
+        End Sub
+
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            Dim g As Graphics = e.Graphics
+            g.DrawRectangle(SystemPens.ControlDark, 0, 0, Width - 1, Height - 1)
+            Dim title As New Rectangle(1, 1, cellW * Cols, cellH)
+            g.FillRectangle(SystemBrushes.ActiveCaption, title)
+            Dim f As TextFormatFlags = TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter
+            TextRenderer.DrawText(g, _selected.ToString("yyyy-MM"), Font, title, SystemColors.ActiveCaptionText, f)
+            TextRenderer.DrawText(g, "<", Font, New Rectangle(1, 1, cellW, cellH), SystemColors.ActiveCaptionText, f)
+            TextRenderer.DrawText(g, ">", Font, New Rectangle(1 + cellW * (Cols - 1), 1, cellW, cellH), SystemColors.ActiveCaptionText, f)
+            Dim names As String = "日一二三四五六"
+            For c As Integer = 0 To Cols - 1
+                TextRenderer.DrawText(g, names.Substring(c, 1), Font, CellRect(0, c), SystemColors.GrayText, f)
+            Next
+            Dim d As Date = FirstCell
+            For r As Integer = 1 To 6
+                For c As Integer = 0 To Cols - 1
+                    Dim rc As Rectangle = CellRect(r, c)
+                    Dim color As Color = If(d.Month = _selected.Month, SystemColors.WindowText, SystemColors.GrayText)
+                    If d = _selected Then g.FillRectangle(SystemBrushes.Highlight, rc) : color = SystemColors.HighlightText
+                    If d = Date.Today Then g.DrawRectangle(Pens.Red, rc.X, rc.Y, rc.Width - 1, rc.Height - 1)
+                    TextRenderer.DrawText(g, d.Day.ToString(), Font, rc, color, f)
+                    d = d.AddDays(1)
+                Next
+            Next
+        End Sub
+
+        ' Row 0 holds the day names, rows 1 to 6 the days (the title row lies above row 0).
+        Private Function CellRect(ByVal row As Integer, ByVal col As Integer) As Rectangle
+            Return New Rectangle(1 + col * cellW, 1 + (row + 1) * cellH, cellW, cellH)
+        End Function
+
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            MyBase.OnMouseDown(e)
+            Focus()
+            Dim col As Integer = Math.Min(Cols - 1, Math.Max(0, (e.X - 1) \ cellW)), row As Integer = (e.Y - 1) \ cellH - 1
+            If row = -1 AndAlso col = 0 Then
+                MoveTo(_selected.AddMonths(-1))
+            ElseIf row = -1 AndAlso col = Cols - 1 Then
+                MoveTo(_selected.AddMonths(1))
+            ElseIf row >= 1 AndAlso row <= 6 Then
+                MoveTo(FirstCell.AddDays((row - 1) * Cols + col))
+                RaiseEvent Picked(Me, EventArgs.Empty)
+            End If
+        End Sub
+
+        Protected Overrides Function IsInputKey(ByVal keyData As Keys) As Boolean
+            Return (keyData And Keys.KeyCode) <> Keys.Tab OrElse MyBase.IsInputKey(keyData)
+        End Function
+
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
-            If e.KeyCode = Keys.Delete Then EditValue = Nothing : e.Handled = True
             MyBase.OnKeyDown(e)
-        End Sub
-
-        Protected Overrides Sub OnCloseUp(ByVal e As EventArgs)
-            If _editValue Is Nothing Then EditValue = Value.Date
-            MyBase.OnCloseUp(e)
-        End Sub
-
-        Private Sub ShowEditValue()
-            setting = True
-            Try
-                If _editValue Is Nothing Then
-                    CustomFormat = " "
-                Else
-                    CustomFormat = "yyyy-MM-dd"
-                    Value = CDate(_editValue)
-                End If
-            Finally
-                setting = False
-            End Try
-        End Sub
-
-        Protected Overrides Sub OnValueChanged(ByVal e As EventArgs)
-            If Not setting Then EditValue = Value.Date
-            MyBase.OnValueChanged(e)
+            Select Case e.KeyCode
+                Case Keys.Left : MoveTo(_selected.AddDays(-1))
+                Case Keys.Right : MoveTo(_selected.AddDays(1))
+                Case Keys.Up : MoveTo(_selected.AddDays(-7))
+                Case Keys.Down : MoveTo(_selected.AddDays(7))
+                Case Keys.PageUp : MoveTo(_selected.AddMonths(-1))
+                Case Keys.PageDown : MoveTo(_selected.AddMonths(1))
+                Case Keys.Enter : RaiseEvent Picked(Me, EventArgs.Empty)
+            End Select
         End Sub
     End Class
 
@@ -406,7 +544,12 @@ Namespace DevExpress.XtraEditors
             Try
                 BeginUpdate()
                 Items.Clear()
-                For Each o As Object In _properties.Items : Items.Add(o) : Next
+                Dim w As Integer = Width
+                For Each o As Object In _properties.Items
+                    Items.Add(o)
+                    w = Math.Max(w, TextRenderer.MeasureText(GetItemText(o), Font).Width + ItemHeight + 8)
+                Next
+                DropDownWidth = w
                 EndUpdate()
             Finally
                 syncing = False
@@ -592,18 +735,21 @@ Namespace DevExpress.XtraEditors
             If Not syncing AndAlso rb.Checked Then SelectedIndex = Controls.IndexOf(rb)
         End Sub
 
-        ' One row per item when they fit the height, else one column per item.
+        ' One row per item when they fit the height, else side by side (each at least as wide as it needs).
         Protected Overrides Sub OnLayout(ByVal e As LayoutEventArgs)
             MyBase.OnLayout(e)
             Dim n As Integer = Controls.Count
             If n = 0 Then Return
             Dim r As Rectangle = DisplayRectangle
             Dim rows As Boolean = r.Height \ n >= Font.Height + 4
+            Dim x As Integer = r.X
             For i As Integer = 0 To n - 1
                 If rows Then
                     Controls(i).Bounds = New Rectangle(r.X + 4, r.Y + i * r.Height \ n, r.Width - 4, r.Height \ n)
                 Else
-                    Controls(i).Bounds = New Rectangle(r.X + 4 + i * r.Width \ n, r.Y, r.Width \ n - 4, r.Height)
+                    Dim w As Integer = Math.Max(r.Width \ n, TextRenderer.MeasureText(Controls(i).Text, Font).Width + 18)
+                    Controls(i).Bounds = New Rectangle(x, r.Y, w, r.Height)
+                    x += w
                 End If
             Next
         End Sub

@@ -1,6 +1,9 @@
 Imports System.Reflection
 Imports System.Threading
 
+' The dialogs' answers, the messages and the program's database are shared: one test at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
 ''' Runs a test body on its own STA thread with a time limit, and answers the modal dialogs it
 ''' opens: each reply is a button text ("OK", "Yes", "No", "Cancel") or an Action(Of Form).
@@ -19,7 +22,7 @@ Public Module Ui
         replies = New Queue(Of Object)(answers)
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
-                                Dim timer As New Timer With {.Interval = 100}
+                                Dim timer As New Windows.Forms.Timer With {.Interval = 100}
                                 AddHandler timer.Tick, AddressOf Answer
                                 timer.Start()
                                 Try
@@ -67,6 +70,32 @@ Public Module Ui
         If b Is Nothing Then Throw New ArgumentException("no button " & textOrName & " on " & parent.Text)
         CType(b, IButtonControl).PerformClick()
     End Sub
+
+    ''' <summary>Clicks the first enabled or not menu, tool bar or status bar item of that name (a bar item's Name).</summary>
+    Public Sub ClickItem(ByVal parent As Control, ByVal name As String)
+        Dim item As ToolStripItem = FindItem(parent, name)
+        If item Is Nothing Then Throw New ArgumentException("no item " & name)
+        item.PerformClick()
+    End Sub
+
+    Public Function FindItem(ByVal parent As Control, ByVal name As String) As ToolStripItem
+        For Each c As Control In parent.Controls
+            Dim found As ToolStripItem = If(TypeOf c Is ToolStrip, FindItem(CType(c, ToolStrip).Items, name), FindItem(c, name))
+            If found IsNot Nothing Then Return found
+        Next
+        Return Nothing
+    End Function
+
+    Private Function FindItem(ByVal items As ToolStripItemCollection, ByVal name As String) As ToolStripItem
+        For Each t As ToolStripItem In items
+            If t.Name = name Then Return t
+            If TypeOf t Is ToolStripDropDownItem Then
+                Dim inner As ToolStripItem = FindItem(CType(t, ToolStripDropDownItem).DropDownItems, name)
+                If inner IsNot Nothing Then Return inner
+            End If
+        Next
+        Return Nothing
+    End Function
 
     Public Function Find(ByVal parent As Control, ByVal textOrName As String) As Control
         For Each c As Control In parent.Controls
