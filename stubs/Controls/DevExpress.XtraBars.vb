@@ -387,7 +387,10 @@ Namespace DevExpress.XtraBars
             _editors.Add(ed)
             Dim ps = If((l.UserDefines And BarLinkUserDefines.PaintStyle) <> 0, l.PaintStyle, PaintStyle)
             Dim w = If((l.UserDefines And BarLinkUserDefines.Width) <> 0, l.Width, 0)
-            Return New ToolStripControlHost(New EditPanel(ed, w, place = LinkPlace.Menu OrElse ps <> BarItemPaintStyle.Standard))
+            Dim host As New ToolStripControlHost(New EditPanel(ed, w, place = LinkPlace.Menu OrElse ps <> BarItemPaintStyle.Standard))
+            ' Mono's host disposes its control from the finalizer too, which throws once the form is gone.
+            GC.SuppressFinalize(host)
+            Return host
         End Function
 
         Protected Overrides Sub Show(ByVal t As ToolStripItem)
