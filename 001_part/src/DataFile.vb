@@ -55,9 +55,7 @@ Public Class DataFile
             MkDir(strPath)
         Catch ex As Exception
         End Try
-        ' hh gives a 12-hour hour with no AM/PM marker. For example, a backup at 14:05:09 gets the
-        ' time part 02-05-09.
-        strFileName = Format(Now, "yyyy-MM-dd_hh-mm-ss") & ".ZensaZo"
+        strFileName = Format(Now, "yyyy-MM-dd_HH-mm-ss") & ".ZensaZo"
         Try
             CopyFiles(strSourcePath, strPath & "\" & strFileName)
             ' True only means nothing escaped. A missing source is skipped and a failed copy is

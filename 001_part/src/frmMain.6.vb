@@ -155,7 +155,7 @@ Partial Public Class frmMain
             If intHint = MsgBoxResult.Ok Then
                 ' Backups are looked for in the Backup folder under the program's startup
                 ' directory.
-                Process.Start("explorer.exe", Application.StartupPath & "\Backup\")
+                Process.Start("explorer.exe", IO.Path.Combine(Application.StartupPath, "Backup"))
             End If
         Else
             MessageBox.Show("数据备份失败！")
@@ -174,7 +174,7 @@ Partial Public Class frmMain
             If intHint = MsgBoxResult.Ok Then
                 ' Exported files are looked for in the XML folder under the program's startup
                 ' directory.
-                Process.Start("explorer.exe", Application.StartupPath & "\XML\")
+                Process.Start("explorer.exe", IO.Path.Combine(Application.StartupPath, "XML"))
             End If
         Else
             MessageBox.Show("数据导出失败！")

@@ -11,19 +11,14 @@ Imports System.Threading
 ''' </summary>
 Public Module Ui
     Public Messages As New List(Of String)
-    Private replies As New Queue(Of Object)
-    Private answered As New Dictionary(Of Form, Integer)
-    Private count As Integer
 
     Public Sub Run(ByVal body As Action, ByVal ParamArray answers() As Object)
-        Messages.Clear()
-        answered.Clear()
-        count = 0
-        replies = New Queue(Of Object)(answers)
+        Dim run As New Answerer(answers)
+        Messages = run.Messages
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
                                 Dim timer As New Windows.Forms.Timer With {.Interval = 100}
-                                AddHandler timer.Tick, AddressOf Answer
+                                AddHandler timer.Tick, AddressOf run.Answer
                                 timer.Start()
                                 Try
                                     body()
@@ -34,35 +29,54 @@ Public Module Ui
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.Start()
-        If Not t.Join(60000) Then Throw New TimeoutException("test body did not finish; dialogs: " & String.Join(" | ", Messages))
+        If Not t.Join(60000) Then
+            ' Let the stuck body end by closing whatever it waits on, so later tests run clean.
+            run.Abandoned = True
+            t.Join(10000)
+            Throw New TimeoutException("test body did not finish; dialogs: " & String.Join(" | ", run.Messages))
+        End If
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ' A form is answered again only after another dialog has been answered since (a login
-    ' form shown again after its error message, say).
-    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
-        For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
-            Dim f As Form = Application.OpenForms(i)
-            If Not f.Modal OrElse Not f.Visible Then Continue For
-            If answered.ContainsKey(f) AndAlso answered(f) = count - 1 Then Return
-            answered(f) = count
-            count += 1
-            Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
-            If replies.Count = 0 Then
-                Messages.Add("(unexpected dialog, closed)")
-                f.Close()
+    Private Class Answerer
+        Public ReadOnly Messages As New List(Of String)
+        Public Abandoned As Boolean
+        Private ReadOnly replies As Queue(Of Object)
+        Private ReadOnly answered As New Dictionary(Of Form, Integer)
+        Private count As Integer
+
+        Public Sub New(ByVal answers() As Object)
+            replies = New Queue(Of Object)(answers)
+        End Sub
+
+        ' Answers the newest modal dialog of this thread. A form is answered again only after
+        ' another dialog has been answered since (a login form shown again after its error
+        ' message, say).
+        Public Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+            For i As Integer = Application.OpenForms.Count - 1 To 0 Step -1
+                Dim f As Form = Application.OpenForms(i)
+                If f.InvokeRequired OrElse Not f.Modal OrElse Not f.Visible Then Continue For
+                If Abandoned Then f.Close() : Return
+                If answered.ContainsKey(f) AndAlso answered(f) = count - 1 Then Return
+                answered(f) = count
+                count += 1
+                Dim text As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                Messages.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+                If replies.Count = 0 Then
+                    Messages.Add("(unexpected dialog, closed)")
+                    f.Close()
+                    Return
+                End If
+                Dim reply As Object = replies.Dequeue()
+                If TypeOf reply Is Action(Of Form) Then
+                    f.BeginInvoke(reply, f)
+                Else
+                    f.BeginInvoke(New Action(Sub() Click(f, CStr(reply))))
+                End If
                 Return
-            End If
-            Dim reply As Object = replies.Dequeue()
-            If TypeOf reply Is Action(Of Form) Then
-                f.BeginInvoke(reply, f)
-            Else
-                f.BeginInvoke(New Action(Sub() Click(f, CStr(reply))))
-            End If
-            Return
-        Next
-    End Sub
+            Next
+        End Sub
+    End Class
 
     ''' <summary>Clicks the button (any IButtonControl) whose text or name is given.</summary>
     Public Sub Click(ByVal parent As Control, ByVal textOrName As String)
