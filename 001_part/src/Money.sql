@@ -1,9 +1,10 @@
 -- The database Money.ZensaZo (SQLite), made by the build with sqlite3 where it is absent.
 -- BIT, DATETIME and CURRENCY read back as Boolean, Date and Decimal; dates are stored as 'yyyy-MM-dd'.
+-- Names compare without case, as Jet compares text.
 PRAGMA foreign_keys = ON;
 BEGIN;
 CREATE TABLE Admin (
-    UserName TEXT NOT NULL PRIMARY KEY,
+    UserName TEXT NOT NULL COLLATE NOCASE PRIMARY KEY,
     UserPassword TEXT NOT NULL,          -- uppercase hex MD5 of the ASCII password
     AccountBookID INTEGER NOT NULL DEFAULT 0,   -- default book, 0 for none
     UserLoginTimes INTEGER NOT NULL DEFAULT 0,
@@ -12,14 +13,14 @@ CREATE TABLE Admin (
 );
 CREATE TABLE AccountBook (
     AccountBookID INTEGER PRIMARY KEY AUTOINCREMENT,
-    AccountBookName TEXT NOT NULL,
+    AccountBookName TEXT NOT NULL COLLATE NOCASE,
     AccountBalance CURRENCY NOT NULL DEFAULT 0,
     AccountBookMemo TEXT,
     IsBalance BIT NOT NULL DEFAULT 0
 );
 CREATE TABLE Type (
     TypeID INTEGER PRIMARY KEY AUTOINCREMENT,
-    TypeName TEXT NOT NULL,
+    TypeName TEXT NOT NULL COLLATE NOCASE,
     InOut BIT NOT NULL DEFAULT 0,        -- true: income, false: expense
     TypeMemo TEXT,
     TypeDefault CURRENCY NOT NULL DEFAULT 0

@@ -544,7 +544,7 @@ Namespace DevExpress.XtraEditors
             Try
                 BeginUpdate()
                 Items.Clear()
-                Dim w As Integer = Width
+                Dim w As Integer = Math.Max(Width, 1)
                 For Each o As Object In _properties.Items
                     Items.Add(o)
                     w = Math.Max(w, TextRenderer.MeasureText(GetItemText(o), Font).Width + ItemHeight + 8)
