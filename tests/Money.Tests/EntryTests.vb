@@ -7,35 +7,6 @@ Public Class EntryTests
     Private Const Travel As String = "INSERT INTO AccountBook(AccountBookName, IsBalance) VALUES ('旅行', 0)"
     Private Const Ins As String = "INSERT INTO Account(AccountDate, AccountSum, AccountMemo, TypeID, AccountBookID) VALUES "
 
-    Private Shared Function Act(ByVal a As Action(Of Form)) As Action(Of Form)
-        Return a
-    End Function
-
-    Private Shared Function Sql(ByVal q As String) As String
-        Return Convert.ToString(Program.Scalar(q))
-    End Function
-
-    ''' <summary>Clicks a bar item's link: in the form's main menu, else on its tool bars.</summary>
-    Private Shared Sub Bar(ByVal f As Form, ByVal name As String, Optional ByVal tool As Boolean = False)
-        Dim found As ToolStripItem = Nothing
-        Dim walk As Action(Of Control) = Sub(c)
-                                             If TypeOf c Is ToolStrip AndAlso (c Is f.MainMenuStrip) <> tool AndAlso found Is Nothing Then found = Find(CType(c, ToolStrip).Items, name)
-                                             For Each k As Control In c.Controls : walk(k) : Next
-                                         End Sub
-        walk(f)
-        found.PerformClick()
-    End Sub
-
-    Private Shared Function Find(ByVal items As ToolStripItemCollection, ByVal name As String) As ToolStripItem
-        For Each it As ToolStripItem In items
-            If it.Name = name Then Return it
-            Dim d As ToolStripDropDownItem = TryCast(it, ToolStripDropDownItem)
-            Dim inner As ToolStripItem = If(d Is Nothing, Nothing, Find(d.DropDownItems, name))
-            If inner IsNot Nothing Then Return inner
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>The list's rows as "type|date|sum|memo" (and the book first for the advanced search).</summary>
     Private Shared Function Rows(ByVal lv As ListView, ByVal n As Integer) As String
         Dim s As New List(Of String)

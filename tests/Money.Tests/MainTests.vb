@@ -155,7 +155,7 @@ Public Class MainTests
                        "Insert Into AccountBook (AccountBookName, AccountBalance, AccountBookMemo, IsBalance) Values ('旧帐本', 0, '', 1)",
                        "Insert Into Account (AccountBookID, TypeID, AccountDate, AccountSum, AccountMemo) Select 1, TypeID, '2005-03-01', 12.5, '午饭' From Type Where InOut = 0 Limit 1",
                        "Insert Into Account (AccountBookID, TypeID, AccountDate, AccountSum, AccountMemo) Select 2, TypeID, '2005-03-02', 100, '奖金' From Type Where InOut = 1 Limit 1")
-                   Ui.ClickItem(frm, "ibtnReport")
+                   Bar(frm, "ibtnReport")
                    frm.Dispose()
                End Sub, Login(), New Action(Of Form)(Sub(f)
                                                          Dim r As frmDetailReport = CType(f, frmDetailReport)

@@ -39,20 +39,9 @@ Public Class MenuTests
     ''' <summary>Clicks the main-menu items named, in turn.</summary>
     Private Shared Sub Menu(ByVal m As frmMain, ByVal ParamArray names() As String)
         For Each name As String In names
-            Find(m.MainMenuStrip.Items, name).PerformClick()
+            FindItem(m.MainMenuStrip.Items, name).PerformClick()
         Next
     End Sub
-
-    Private Shared Function Find(ByVal items As ToolStripItemCollection, ByVal name As String) As ToolStripItem
-        For Each it As ToolStripItem In items
-            If it.Name = name Then Return it
-            If TypeOf it Is ToolStripDropDownItem Then
-                Dim inner As ToolStripItem = Find(CType(it, ToolStripDropDownItem).DropDownItems, name)
-                If inner IsNot Nothing Then Return inner
-            End If
-        Next
-        Return Nothing
-    End Function
 
     ''' <summary>What the dialogs after the login said.</summary>
     Private Shared Function Said() As String()

@@ -36,6 +36,11 @@ Public Module Program
                End Sub
     End Function
 
+    ''' <summary>The first column of the first row of a query, as text.</summary>
+    Public Function Sql(ByVal q As String) As String
+        Return Convert.ToString(Scalar(q))
+    End Function
+
     ''' <summary>Runs a query on the program's database and returns the first column of the first row.</summary>
     Public Function Scalar(ByVal sql As String) As Object
         Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Database)

@@ -6,40 +6,6 @@ Imports 个人理财
 Public Class TypeUserTests
     Private Const Entries As String = "INSERT INTO Account(AccountDate, AccountSum, AccountMemo, TypeID, AccountBookID) VALUES ('2025-01-05', 50, '薪', 1, 1), ('2025-03-09', 30, '车', 5, 1), ('2025-03-10', 20, '饭', 4, 1)"
 
-    Private Shared Function Act(ByVal a As Action(Of Form)) As Action(Of Form)
-        Return a
-    End Function
-
-    Private Shared Function Sql(ByVal q As String) As String
-        Return Convert.ToString(Program.Scalar(q))
-    End Function
-
-    ''' <summary>Clicks a bar item through its link in the main menu, or on a tool bar.</summary>
-    Private Shared Sub Bar(ByVal m As Form, ByVal name As String, Optional ByVal tool As Boolean = False)
-        Dim strips As New List(Of ToolStrip)
-        Dim walk As Action(Of Control) = Sub(c)
-                                             If TypeOf c Is ToolStrip AndAlso (c Is m.MainMenuStrip) <> tool Then strips.Add(CType(c, ToolStrip))
-                                             For Each k As Control In c.Controls : walk(k) : Next
-                                         End Sub
-        walk(m)
-        For Each s As ToolStrip In strips
-            Dim it As ToolStripItem = Find(s.Items, name)
-            If it IsNot Nothing Then it.PerformClick() : Return
-        Next
-        Throw New ArgumentException("no bar item " & name)
-    End Sub
-
-    Private Shared Function Find(ByVal items As ToolStripItemCollection, ByVal name As String) As ToolStripItem
-        For Each it As ToolStripItem In items
-            If it.Name = name Then Return it
-            If TypeOf it Is ToolStripDropDownItem Then
-                Dim inner As ToolStripItem = Find(CType(it, ToolStripDropDownItem).DropDownItems, name)
-                If inner IsNot Nothing Then Return inner
-            End If
-        Next
-        Return Nothing
-    End Function
-
     ''' <summary>The main window's type combo: each entry's image index and text.</summary>
     Private Shared Function Types(ByVal m As frmMain) As String
         Dim s As New List(Of String)

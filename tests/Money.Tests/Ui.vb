@@ -85,30 +85,31 @@ Public Module Ui
         CType(b, IButtonControl).PerformClick()
     End Sub
 
-    ''' <summary>Clicks the first enabled or not menu, tool bar or status bar item of that name (a bar item's Name).</summary>
-    Public Sub ClickItem(ByVal parent As Control, ByVal name As String)
-        Dim item As ToolStripItem = FindItem(parent, name)
-        If item Is Nothing Then Throw New ArgumentException("no item " & name)
-        item.PerformClick()
+    ''' <summary>Clicks a bar item (by its Name) through its link in the main menu, or on a tool bar.</summary>
+    Public Sub Bar(ByVal f As Form, ByVal name As String, Optional ByVal tool As Boolean = False)
+        Dim found As ToolStripItem = Nothing
+        Dim walk As Action(Of Control) = Sub(c)
+                                             If TypeOf c Is ToolStrip AndAlso (c Is f.MainMenuStrip) <> tool AndAlso found Is Nothing Then found = FindItem(CType(c, ToolStrip).Items, name)
+                                             For Each k As Control In c.Controls : walk(k) : Next
+                                         End Sub
+        walk(f)
+        If found Is Nothing Then Throw New ArgumentException("no bar item " & name)
+        found.PerformClick()
     End Sub
 
-    Public Function FindItem(ByVal parent As Control, ByVal name As String) As ToolStripItem
-        For Each c As Control In parent.Controls
-            Dim found As ToolStripItem = If(TypeOf c Is ToolStrip, FindItem(CType(c, ToolStrip).Items, name), FindItem(c, name))
-            If found IsNot Nothing Then Return found
+    Public Function FindItem(ByVal items As ToolStripItemCollection, ByVal name As String) As ToolStripItem
+        For Each it As ToolStripItem In items
+            If it.Name = name Then Return it
+            Dim d As ToolStripDropDownItem = TryCast(it, ToolStripDropDownItem)
+            Dim inner As ToolStripItem = If(d Is Nothing, Nothing, FindItem(d.DropDownItems, name))
+            If inner IsNot Nothing Then Return inner
         Next
         Return Nothing
     End Function
 
-    Private Function FindItem(ByVal items As ToolStripItemCollection, ByVal name As String) As ToolStripItem
-        For Each t As ToolStripItem In items
-            If t.Name = name Then Return t
-            If TypeOf t Is ToolStripDropDownItem Then
-                Dim inner As ToolStripItem = FindItem(CType(t, ToolStripDropDownItem).DropDownItems, name)
-                If inner IsNot Nothing Then Return inner
-            End If
-        Next
-        Return Nothing
+    ''' <summary>Types a lambda as a dialog reply.</summary>
+    Public Function Act(ByVal a As Action(Of Form)) As Action(Of Form)
+        Return a
     End Function
 
     Public Function Find(ByVal parent As Control, ByVal textOrName As String) As Control
