@@ -191,6 +191,7 @@ Partial Class frmCreateAccountBook
         'lvAccountBook
         '
         Me.lvAccountBook.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7})
+        Me.lvAccountBook.ContextMenu = Me.cmenuAccountBook
         Me.lvAccountBook.Dock = System.Windows.Forms.DockStyle.Top
         Me.lvAccountBook.FullRowSelect = True
         Me.lvAccountBook.HideSelection = False

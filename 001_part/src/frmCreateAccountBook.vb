@@ -140,7 +140,7 @@ Public Class frmCreateAccountBook
         Next objListViewItem
     End Sub
 
-    Private Sub btnNewAccountBook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewAccountBook.Click
+    Private Sub btnNewAccountBook_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNewAccountBook.Click, menuAddAccountBook.Click
         Dim frmAddAccountBook As New frmAddAccountBook
         frmAddAccountBook.ShowDialog()
         ' Reloads whatever the dialog result, so a book added there appears at once.
@@ -160,7 +160,7 @@ Public Class frmCreateAccountBook
         dbrDB.Close()
     End Function
 
-    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click, menuDelAccount.Click
         If Len(txtAccountBookName.Text) = 0 Or Len(txtTmpAccountBookID.Text) = 0 Then
             MessageBox.Show("请选择要删除的记帐本！")
             Exit Sub
