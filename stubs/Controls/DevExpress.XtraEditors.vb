@@ -40,6 +40,12 @@ Namespace DevExpress.XtraEditors
     Public Class SimpleButton
         Inherits Button
         Public Property Style As ViewStyle
+
+        ' Mono's button draws no text when it is lower than about 23 pixels (the "…" buttons).
+        Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            MyBase.OnPaint(e)
+            If Height < 23 Then TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, If(Enabled, ForeColor, SystemColors.GrayText), TextFormatFlags.HorizontalCenter Or TextFormatFlags.VerticalCenter)
+        End Sub
     End Class
 
     ' A one-line text box.
