@@ -1076,7 +1076,7 @@ Partial Public Class frmMain
     ''' <remarks>
     ''' btnTotalCount_Click,menuTotalCount_Click: 结帐统计
     ''' </remarks>
-    Private Sub btnTotalCount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTotalCount.Click, menuTotalCount.Click
+    Private Sub btnTotalCount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnTotalCount.Click, menuTotalCount.Click, menuCountTotal.Click
 
         If Me.imglistAccountBook.SelectedIndex < 0 Then
 

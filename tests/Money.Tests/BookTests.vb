@@ -157,10 +157,11 @@ Public Class BookTests
                    Bar(m, "ibtnTotalCount")
                    Bar(m, "ibtnTotalCount", True)
                    m.menuTotalCount.PerformClick()
+                   m.menuCountTotal.PerformClick()
                    m.imglistAccountBook.SelectedIndex = -1
                    m.btnTotalCount.PerformClick()
-               End Sub, Program.Login(), Stats(seen), Stats(seen), Stats(seen), Stats(seen), "OK")
-        Assert.Equal({Totals, Totals, Totals, Totals}, seen.ToArray())
+               End Sub, Program.Login(), Stats(seen), Stats(seen), Stats(seen), Stats(seen), Stats(seen), "OK")
+        Assert.Equal({Totals, Totals, Totals, Totals, Totals}, seen.ToArray())
         Assert.Equal("请选择要统计的记帐本！", Ui.Messages(Ui.Messages.Count - 1))
     End Sub
 
