@@ -79,7 +79,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        iDateTime.Caption = "当前时间：" & Format(Now, "yy-M-d hh:mm:ss")
+        iDateTime.Caption = "当前时间：" & Format(Now, "yy-M-d HH:mm:ss")
     End Sub
 
     Private Sub ips_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ipsWXP.ItemClick, ipsOXP.ItemClick, ipsO2K.ItemClick, ipsO3.ItemClick
