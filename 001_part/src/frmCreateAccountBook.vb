@@ -12,8 +12,8 @@ Public Class frmCreateAccountBook
     ''' <summary>
     ''' Books whose IsBalance is true get empty first-column text and image 1, and all others get a
     ''' single space and image 0. lvAccountBook_SelectedIndexChanged relies on that empty text to
-    ''' lock the row, so the two markers must stay distinct. IsBalance books are listed first,
-    ''' newest ID first within each group.
+    ''' lock the row, so the two markers must stay distinct. Open books are listed first (Jet
+    ''' stores a true IsBalance as -1), newest ID first within each group.
     ''' </summary>
     Private Sub initlvAccountBook()
         '加载记帐本
@@ -192,5 +192,21 @@ Public Class frmCreateAccountBook
         Dim frmTotalCount As New frmTotalCount
         frmTotalCount.ShowDialog(CInt(txtTmpAccountBookID.Text))
 
+    End Sub
+
+    Private Sub menuSetDefault_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuSetDefault.Click
+        If Len(txtAccountBookName.Text) = 0 Or Len(txtTmpAccountBookID.Text) = 0 Then
+            MessageBox.Show("请选择要设为默认的记帐本！")
+            Exit Sub
+        End If
+
+        ' The default book is stored per user in Admin, as the main window's 设为默认帐簿 does.
+        Dim myCommand As New OleDb.OleDbCommand("Update Admin Set AccountBookID = ? Where UserName = ?", conn)
+        myCommand.Parameters.AddWithValue("AccountBookID", CInt(txtTmpAccountBookID.Text))
+        myCommand.Parameters.AddWithValue("UserName", strUserName)
+        myCommand.ExecuteNonQuery()
+        intAccountBook = CInt(txtTmpAccountBookID.Text)
+
+        MessageBox.Show("默认记帐本已修改为<" & txtAccountBookName.Text & ">！")
     End Sub
 End Class

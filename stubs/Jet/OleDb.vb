@@ -57,13 +57,14 @@ Namespace Global.System.Data.OleDb
         End Sub
 
         ' Jet SQL to SQLite, outside the '...' literals: #date# (as VB writes a Date, current culture)
-        ' becomes 'yyyy-MM-dd', Now() the local time, and text + '...' (or '...' + text) ||.
-        ' True and False need nothing: SQLite reads them as 1 and 0.
+        ' becomes 'yyyy-MM-dd', Now() the local time, text + '...' (or '...' + text) ||, and True and
+        ' False Jet's -1 and 0 (so Order By a Yes/No column puts True first ascending, as in Jet).
         Friend Shared Function ToSqlite(jetSql As String) As String
             Dim parts = Regex.Split(jetSql, "('(?:[^']|'')*')")
             For i = 0 To parts.Length - 1 Step 2
                 Dim p = Regex.Replace(parts(i), "#([^#]*)#", Function(m) "'" & Date.Parse(m.Groups(1).Value, CultureInfo.CurrentCulture).ToString("yyyy-MM-dd", CultureInfo.InvariantCulture) & "'")
                 p = Regex.Replace(p, "\bNow\s*\(\s*\)", "datetime('now', 'localtime')", RegexOptions.IgnoreCase)
+                p = Regex.Replace(p, "\b(True|False)\b", Function(m) If(m.Value.ToLowerInvariant() = "true", "-1", "0"), RegexOptions.IgnoreCase)
                 If i > 0 Then p = Regex.Replace(p, "^\s*\+", " ||")
                 If i < parts.Length - 1 Then p = Regex.Replace(p, "\+\s*$", "|| ")
                 parts(i) = p
@@ -71,9 +72,16 @@ Namespace Global.System.Data.OleDb
             Return String.Concat(parts)
         End Function
 
+        ' Positional ? parameters, in the order they are added, as Jet takes them.
+        Public ReadOnly Property Parameters As New OleDbParameterCollection
+
         Private Function Make() As SqliteCommand
             If conn.Db Is Nothing Then Throw New InvalidOperationException("The connection is not open.")
-            Return New SqliteCommand(ToSqlite(sql), conn.Db)
+            Dim c As New SqliteCommand(ToSqlite(sql), conn.Db)
+            For Each v In Parameters.Values
+                c.Parameters.Add(New SqliteParameter With {.Value = v})
+            Next
+            Return c
         End Function
 
         Public Function ExecuteReader() As OleDbDataReader
@@ -85,6 +93,14 @@ Namespace Global.System.Data.OleDb
                 Return c.ExecuteNonQuery()
             End Using
         End Function
+    End Class
+
+    Public Class OleDbParameterCollection
+        Friend ReadOnly Values As New List(Of Object)
+
+        Public Sub AddWithValue(parameterName As String, value As Object)
+            Values.Add(value)
+        End Sub
     End Class
 
     Public Class OleDbDataReader

@@ -6,7 +6,7 @@ Public Class BookTests
     Private Const Sums As String = "UPDATE AccountBook SET AccountBalance = 100"
     Private Const Entries As String = "INSERT INTO Account(AccountDate, AccountSum, AccountMemo, TypeID, AccountBookID) VALUES ('2025-01-05', 50, '薪', 1, 1), ('2025-03-09', 30, '饭', 4, 1)"
     Private Const Travel As String = "INSERT INTO AccountBook(AccountBookName, AccountBalance, AccountBookMemo) VALUES ('旅行', 0, '')"
-    Private Const Old As String = "INSERT INTO AccountBook(AccountBookName, AccountBookMemo, IsBalance) VALUES ('旧帐', '封', 1)"
+    Private Const Old As String = "INSERT INTO AccountBook(AccountBookName, AccountBookMemo, IsBalance) VALUES ('旧帐', '封', -1)"
     ' Book 1's statistics as frmTotalCount and frmJieSuan show them: 100 + 50 - 30 = 120.
     Private Shared ReadOnly Totals As String = "起始时间：" & CStr(#1/5/2025#) & "，截止时间：" & CStr(#3/9/2025#) & vbCrLf &
         "期初余额：￥100" & vbCrLf & "收入费用：￥50" & vbCrLf & "支出费用：￥30" & vbCrLf & "费用结算：￥120" & vbCrLf
@@ -87,8 +87,8 @@ Public Class BookTests
                End Sub, Program.Login(),
                Act(Sub(f)
                        d = CType(f, frmCreateAccountBook)
-                       Pick(d, 0, seen)
                        Pick(d, 2, seen)
+                       Pick(d, 1, seen)
                        d.txtAccountBookName.Text = "旅行"
                        d.btnOK.PerformClick()
                    End Sub), "OK",
@@ -98,7 +98,7 @@ Public Class BookTests
                        d.btnOK.PerformClick()
                    End Sub), "Yes", "OK",
                Act(Sub(f)
-                       seen.Add(d.lvAccountBook.Items(2).SubItems(1).Text)
+                       seen.Add(d.lvAccountBook.Items(1).SubItems(1).Text)
                        Menu(d, "统计")
                    End Sub), Stats(seen),
                Act(Sub(f) Menu(d, "删除记帐本")), "Yes", "OK",
@@ -106,13 +106,13 @@ Public Class BookTests
                        For Each it As ListViewItem In d.lvAccountBook.Items : seen.Add(it.ImageIndex & it.SubItems(1).Text) : Next
                        Ui.Click(f, "关闭")
                    End Sub))
-        Assert.Equal({"旧帐|0|封|False", "日常记帐本|100||True", "家用", "期初余额：￥200", "1旧帐", "0旅行"},
+        Assert.Equal({"旧帐|0|封|False", "日常记帐本|100||True", "家用", "期初余额：￥200", "0旅行", "1旧帐"},
                      {seen(0), seen(1), seen(2), seen(3).Split(ChrW(10))(1).Trim(), seen(4), seen(5)})
         Assert.Equal({"用户登录", "记帐本维护", "该记帐本已经存在，请重新设置！", "记帐本维护", "您是否确定要修改该记帐本信息？", "该记帐本信息已经修改成功！",
                       "记帐本维护", "记帐本统计", "记帐本维护", "您是否确定要删除该记帐本？请注意原先属于该记帐本的所有帐务记录会随之被清除！",
                       "该记帐本已被删除，它下面的所有帐务记录也已被删除！", "记帐本维护"}, Ui.Messages.ToArray())
         Assert.Equal("0", Sql("SELECT count(*) FROM Account"))
-        Assert.Equal("旧帐,旅行", Books(m))
+        Assert.Equal("旅行,旧帐", Books(m))
     End Sub
 
     <Fact> Public Sub DeleteBookFromContextMenu()
@@ -147,6 +147,27 @@ Public Class BookTests
                End Sub, Program.Login(), "OK", Program.Login(), "OK")
         Assert.Equal({"2", "旅行", "1"}, seen.ToArray())
         Assert.Equal({"用户登录", "默认记帐本已修改为<旅行>！", "用户登录", "默认记帐本已修改为<日常记帐本>！"}, Ui.Messages.ToArray())
+    End Sub
+
+    <Fact> Public Sub DefaultBookFromMaintainContextMenu()
+        Dim selected As String = Nothing, follows As Integer
+        Ui.Run(Sub()
+                   Program.OpenMain(Travel).menuCreateAccountBook.PerformClick()
+                   follows = intAccountBook
+                   CloseDB()
+                   Dim m As New frmMain
+                   m.Show()
+                   selected = m.imglistAccountBook.Text
+               End Sub, Program.Login(),
+               Act(Sub(f) Menu(CType(f, frmCreateAccountBook), "设为默认帐簿")), "OK",
+               Act(Sub(f)
+                       Dim d As frmCreateAccountBook = CType(f, frmCreateAccountBook)
+                       d.lvAccountBook.Items(0).Selected = True
+                       Menu(d, "设为默认帐簿")
+                   End Sub), "OK", Act(Sub(f) Ui.Click(f, "关闭")), Program.Login())
+        Assert.Equal({"用户登录", "记帐本维护", "请选择要设为默认的记帐本！", "记帐本维护", "默认记帐本已修改为<旅行>！", "记帐本维护", "用户登录"}, Ui.Messages.ToArray())
+        Assert.Equal({"2", "2"}, {Sql("SELECT AccountBookID FROM Admin"), CStr(follows)})
+        Assert.Equal("旅行", selected)
     End Sub
 
     <Fact> Public Sub StatisticsFromButtonMenuToolBarAndContextMenu()
@@ -191,16 +212,16 @@ Public Class BookTests
         Ui.Run(Sub()
                    m = Program.OpenMain(Sums, Entries, Travel)
                    m.menuBalanceBook.PerformClick()
-                   m.imglistAccountBook.SelectedIndex = 0
+                   m.imglistAccountBook.SelectedIndex = 1
                End Sub, Program.Login(), Settle(1, seen), "Yes", Act(Sub(f)
                                                                         seen.Add(CType(f, frmJieSuan).memoTotalCount.Text)
                                                                         Ui.Click(f, "btnOK")
                                                                     End Sub), Lists(seen))
         Assert.Equal({"2,2,2", Totals, "1,1,1"}, seen.ToArray())
         Assert.Equal("账本结算与合并|您是否确定要结算该记帐本？您以后将不能再在该记帐本内进行记帐操作！|结算|账本结算与合并", String.Join("|", Ui.Messages.GetRange(1, 4)))
-        Assert.Equal("1", Sql("SELECT IsBalance || '' FROM AccountBook WHERE AccountBookID = 1"))
-        Assert.Equal("日常记帐本,旅行", Books(m))
-        Assert.Equal(7, CType(m.imglistAccountBook.Items(0), DevExpress.XtraEditors.Controls.ImageListBoxItem).ImageIndex)
+        Assert.Equal("-1", Sql("SELECT IsBalance || '' FROM AccountBook WHERE AccountBookID = 1"))
+        Assert.Equal("旅行,日常记帐本", Books(m))
+        Assert.Equal(7, CType(m.imglistAccountBook.Items(1), DevExpress.XtraEditors.Controls.ImageListBoxItem).ImageIndex)
         Assert.False(m.btnCreateAccount.Enabled)
     End Sub
 
@@ -220,8 +241,8 @@ Public Class BookTests
         Assert.Equal({"2,2,2", "120", "2,2,2"}, {seen(0), seen(1), seen(3)})
         Assert.Matches("^<日常记帐本>于.+ 结算120元，记入期初结余。$", seen(2))
         Assert.Equal("120|" & seen(2) & "|0", Sql("SELECT AccountBalance || '|' || AccountBookMemo || '|' || IsBalance FROM AccountBook WHERE AccountBookName = '2026'"))
-        Assert.Equal("1", Sql("SELECT IsBalance || '' FROM AccountBook WHERE AccountBookID = 1"))
-        Assert.Equal("日常记帐本,2026,旅行", Books(m))
+        Assert.Equal("-1", Sql("SELECT IsBalance || '' FROM AccountBook WHERE AccountBookID = 1"))
+        Assert.Equal("2026,旅行,日常记帐本", Books(m))
     End Sub
 
     ''' <summary>Notes the entry's sum, memo, types and books, takes the first type and book, clicks 确定.</summary>
@@ -250,8 +271,8 @@ Public Class BookTests
         Assert.Equal({"2,2,2", "120", "其他收入,奖金,工资,|旅行", "1,1,1"}, {seen(0), seen(1), seen(3), seen(4)})
         Assert.Matches("^" & Totals & "<日常记帐本>于.+ 结算120元，记作费用项。$", seen(2))
         Assert.Equal("2|120|3|" & seen(2), Sql("SELECT AccountBookID || '|' || AccountSum || '|' || TypeID || '|' || AccountMemo FROM Account WHERE AccountID = 3"))
-        Assert.Equal("1", Sql("SELECT IsBalance || '' FROM AccountBook WHERE AccountBookID = 1"))
-        Assert.Equal("旧帐,日常记帐本,旅行", Books(m))
+        Assert.Equal("-1", Sql("SELECT IsBalance || '' FROM AccountBook WHERE AccountBookID = 1"))
+        Assert.Equal("旅行,旧帐,日常记帐本", Books(m))
     End Sub
 
     <Fact> Public Sub SettleIntoAnotherBookTakesExpenseTypesForALoss()
@@ -287,13 +308,13 @@ Public Class BookTests
                       "账本结算与合并", "您是否确定要将<日常记帐本>中的费用记录合并至<旅行>中？", "记帐本合并成功！"}, Ui.Messages.ToArray())
         Dim note As String = vbCrLf & "\(于.+，由记帐本<日常记帐本>转入\)"
         Assert.Matches("^2薪" & note & ",2饭" & note & "$", Sql("SELECT group_concat(AccountBookID || AccountMemo) FROM Account"))
-        Assert.Equal("1", Sql("SELECT IsBalance || '' FROM AccountBook WHERE AccountBookID = 1"))
-        Assert.Equal("日常记帐本,旅行", Books(m))
+        Assert.Equal("-1", Sql("SELECT IsBalance || '' FROM AccountBook WHERE AccountBookID = 1"))
+        Assert.Equal("旅行,日常记帐本", Books(m))
     End Sub
 
     <Fact> Public Sub SettleWithNoOpenBookSaysSoAndCloses()
         Ui.Run(Sub()
-                   Dim m As frmMain = Program.OpenMain("UPDATE AccountBook SET IsBalance = 1")
+                   Dim m As frmMain = Program.OpenMain("UPDATE AccountBook SET IsBalance = -1")
                    m.menuBalanceBook.PerformClick()
                End Sub, Program.Login(), "OK")
         Assert.Equal({"用户登录", "没有合适的记帐本可供操作！"}, Ui.Messages.ToArray())

@@ -196,7 +196,7 @@ Public Class EntryTests
                           End Sub)
         Dim closeIt = Act(Sub(f) f.Close())
         Ui.Run(Sub()
-                   m = Program.OpenMain(Travel, "UPDATE AccountBook SET IsBalance = 1 WHERE AccountBookID = 2",
+                   m = Program.OpenMain(Travel, "UPDATE AccountBook SET IsBalance = -1 WHERE AccountBookID = 2",
                                         Ins & "('2025-03-01', 100, 'a', 1, 1), ('2025-03-15', 40, 'b', 4, 1), ('2025-03-20', 60, 'c', 5, 1), ('2025-03-10', 70, 'd', 4, 2), ('2025-03-02', 80, 'e', 9, 1)")
                    Bar(m, "ibtnTurboSearch")
                    Bar(m, "ibtnTurboSearch", True)

@@ -64,23 +64,24 @@ Public Class MainTests
         Assert.Empty(Said())
     End Sub
 
-    ' Books list closed ones first; the default book is selected and its entries listed, expenses
+    ' Books list open ones first, an income type above an expense type in the type list; the default book is selected and its entries listed, expenses
     ' negative; a closed book's entries show with the edit row locked.
     <Fact>
     Public Sub MainWindowListsBooksAndEntriesAndLocksAClosedBook()
         Dim books As New List(Of String), entries As New List(Of String)
-        Dim selected As String, lockedEdit, lockedButton, openEdit As Boolean
+        Dim selected, types As String, lockedEdit, lockedButton, openEdit As Boolean
         Dim closedRows As Integer
         Ui.Run(Sub()
                    Dim frm As frmMain = OpenMain(
-                       "Insert Into AccountBook (AccountBookName, AccountBalance, AccountBookMemo, IsBalance) Values ('旧帐本', 0, '', 1)",
+                       "Insert Into AccountBook (AccountBookName, AccountBalance, AccountBookMemo, IsBalance) Values ('旧帐本', 0, '', -1)",
                        "Insert Into Account (AccountBookID, TypeID, AccountDate, AccountSum, AccountMemo) Select 1, TypeID, '2005-03-01', 12.5, '午饭' From Type Where InOut = 0 Limit 1",
-                       "Insert Into Account (AccountBookID, TypeID, AccountDate, AccountSum, AccountMemo) Select 1, TypeID, '2005-03-02', 100, '奖金' From Type Where InOut = 1 Limit 1",
+                       "Insert Into Account (AccountBookID, TypeID, AccountDate, AccountSum, AccountMemo) Select 1, TypeID, '2005-03-02', 100, '奖金' From Type Where InOut = -1 Limit 1",
                        "Insert Into Account (AccountBookID, TypeID, AccountDate, AccountSum, AccountMemo) Select 2, TypeID, '2005-01-02', 7, '' From Type Limit 1")
                    For i As Integer = 0 To frm.imglistAccountBook.Items.Count - 1
                        books.Add(frm.imglistAccountBook.Items(i).ToString())
                    Next
                    selected = frm.imglistAccountBook.Text
+                   types = frm.cmbAccountType.Properties.Items(0).ToString() & "," & frm.cmbAccountType.Properties.Items(8).ToString()
                    For Each item As ListViewItem In frm.lvAccount.Items
                        entries.Add(item.SubItems(1).Text & " " & item.SubItems(2).Text & " " & item.SubItems(3).Text)
                    Next
@@ -91,8 +92,9 @@ Public Class MainTests
                    lockedButton = frm.btnCreateAccount.Enabled
                    frm.Dispose()
                End Sub, Login())
-        Assert.Equal({"旧帐本", "日常记帐本"}, books)
+        Assert.Equal({"日常记帐本", "旧帐本"}, books)
         Assert.Equal("日常记帐本", selected)
+        Assert.Equal("其他收入,餐饮", types)
         Assert.Equal({"2005-03-02 100 奖金", "2005-03-01 -12.5 午饭"}, entries)
         Assert.True(openEdit)
         Assert.Equal(1, closedRows)
@@ -152,9 +154,9 @@ Public Class MainTests
         Dim rows As New List(Of String), total As String
         Ui.Run(Sub()
                    Dim frm As frmMain = OpenMain(
-                       "Insert Into AccountBook (AccountBookName, AccountBalance, AccountBookMemo, IsBalance) Values ('旧帐本', 0, '', 1)",
+                       "Insert Into AccountBook (AccountBookName, AccountBalance, AccountBookMemo, IsBalance) Values ('旧帐本', 0, '', -1)",
                        "Insert Into Account (AccountBookID, TypeID, AccountDate, AccountSum, AccountMemo) Select 1, TypeID, '2005-03-01', 12.5, '午饭' From Type Where InOut = 0 Limit 1",
-                       "Insert Into Account (AccountBookID, TypeID, AccountDate, AccountSum, AccountMemo) Select 2, TypeID, '2005-03-02', 100, '奖金' From Type Where InOut = 1 Limit 1")
+                       "Insert Into Account (AccountBookID, TypeID, AccountDate, AccountSum, AccountMemo) Select 2, TypeID, '2005-03-02', 100, '奖金' From Type Where InOut = -1 Limit 1")
                    Bar(frm, "ibtnReport")
                    frm.Dispose()
                End Sub, Login(), New Action(Of Form)(Sub(f)

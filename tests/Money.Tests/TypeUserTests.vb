@@ -74,8 +74,8 @@ Public Class TypeUserTests
                        Ui.Click(f, "btnCancle")
                    End Sub))
         Assert.Equal({"0|12.5"}, seen.ToArray())
-        Assert.Equal("1丁,1丙,1乙,1交通,1住房,1其他支出,1购物,1通讯,1餐饮,0其他收入,0奖金,0工资,0甲", Types(m))
-        Assert.Equal("1|12.5|备注", Sql("SELECT InOut || '|' || TypeDefault || '|' || TypeMemo FROM Type WHERE TypeName = '甲'"))
+        Assert.Equal("0其他收入,0奖金,0工资,0甲,1丁,1丙,1乙,1交通,1住房,1其他支出,1购物,1通讯,1餐饮", Types(m))
+        Assert.Equal("-1|12.5|备注", Sql("SELECT InOut || '|' || TypeDefault || '|' || TypeMemo FROM Type WHERE TypeName = '甲'"))
         Assert.Equal("0|0|", Sql("SELECT InOut || '|' || TypeDefault || '|' || TypeMemo FROM Type WHERE TypeName = '丁'"))
         Assert.Equal(4, Ui.Messages.FindAll(Function(s) s = "新费用类型属性已经创建成功！").Count)
     End Sub
@@ -117,13 +117,13 @@ Public Class TypeUserTests
         Assert.Equal({"用户登录", "配置费用列表", "您是否确定要修改该费用类型属性？", "该费用类型属性已经修改成功！", "配置费用列表",
                       "您是否确定要删除该费用类型记录？请注意原先属于该费用类型的所有帐务记录会随之被清除！", "该费用类型属性已被删除！", "配置费用列表",
                       "配置费用列表", "配置费用列表"}, Ui.Messages.ToArray())
-        Assert.Equal("1住房,1其他支出,1购物,1通讯,0其他收入,0吃饭,0奖金,0工资", Types(m))
+        Assert.Equal("0其他收入,0吃饭,0奖金,0工资,1住房,1其他支出,1购物,1通讯", Types(m))
         Dim rows As New List(Of String)
         For Each it As ListViewItem In m.lvAccount.Items
             rows.Add(it.ImageIndex & it.Text & it.SubItems(2).Text)
         Next
         Assert.Equal("0吃饭20,0工资50", String.Join(",", rows))
-        Assert.Equal("1|15|午", Sql("SELECT InOut || '|' || TypeDefault || '|' || TypeMemo FROM Type WHERE TypeName = '吃饭'"))
+        Assert.Equal("-1|15|午", Sql("SELECT InOut || '|' || TypeDefault || '|' || TypeMemo FROM Type WHERE TypeName = '吃饭'"))
         Assert.Equal("0|2", Sql("SELECT (SELECT count(*) FROM Type WHERE TypeName = '交通') || '|' || count(*) FROM Account"))
     End Sub
 
