@@ -1362,7 +1362,7 @@ namespace 购房按揭计算
 			this.txtArea.BorderColor = System.Drawing.Color.FromArgb(((System.Byte)(194)), ((System.Byte)(137)), ((System.Byte)(137)));
 			this.txtArea.ButtonColor = System.Drawing.SystemColors.Control;
 			this.txtArea.CustomBorder = false;
-			this.txtArea.DecimalSymbol = ',';
+			this.txtArea.DecimalSymbol = '.';
 			this.txtArea.ForeColor = System.Drawing.SystemColors.WindowText;
 			this.txtArea.FormatDecimals = true;
 			this.txtArea.FormatMode = Compona.Windows.Forms.FormatMode.Custom;
@@ -1535,7 +1535,7 @@ namespace 购房按揭计算
 			this.txtPlanFirstPay.BorderColor = System.Drawing.Color.FromArgb(((System.Byte)(194)), ((System.Byte)(137)), ((System.Byte)(137)));
 			this.txtPlanFirstPay.ButtonColor = System.Drawing.SystemColors.Control;
 			this.txtPlanFirstPay.CustomBorder = false;
-			this.txtPlanFirstPay.DecimalSymbol = ',';
+			this.txtPlanFirstPay.DecimalSymbol = '.';
 			this.txtPlanFirstPay.ForeColor = System.Drawing.SystemColors.WindowText;
 			this.txtPlanFirstPay.FormatDecimals = true;
 			this.txtPlanFirstPay.FormatMode = Compona.Windows.Forms.FormatMode.Custom;
@@ -1572,7 +1572,7 @@ namespace 购房按揭计算
 			this.txtRate.BorderColor = System.Drawing.Color.FromArgb(((System.Byte)(194)), ((System.Byte)(137)), ((System.Byte)(137)));
 			this.txtRate.ButtonColor = System.Drawing.SystemColors.Control;
 			this.txtRate.CustomBorder = false;
-			this.txtRate.DecimalSymbol = ',';
+			this.txtRate.DecimalSymbol = '.';
 			this.txtRate.ForeColor = System.Drawing.SystemColors.WindowText;
 			this.txtRate.FormatDecimals = true;
 			this.txtRate.FormatMode = Compona.Windows.Forms.FormatMode.Custom;
@@ -1691,7 +1691,7 @@ namespace 购房按揭计算
 			this.txtRisePercent.BorderColor = System.Drawing.Color.FromArgb(((System.Byte)(194)), ((System.Byte)(137)), ((System.Byte)(137)));
 			this.txtRisePercent.ButtonColor = System.Drawing.SystemColors.Control;
 			this.txtRisePercent.CustomBorder = false;
-			this.txtRisePercent.DecimalSymbol = ',';
+			this.txtRisePercent.DecimalSymbol = '.';
 			this.txtRisePercent.ForeColor = System.Drawing.SystemColors.WindowText;
 			this.txtRisePercent.FormatDecimals = true;
 			this.txtRisePercent.FormatMode = Compona.Windows.Forms.FormatMode.Custom;
@@ -1841,14 +1841,14 @@ namespace 购房按揭计算
 		private void btnCoun1t_Click(object sender, System.EventArgs e)
 		{
 			// Both inputs must be non-zero before computing. A zero price or area would make every
-			// result zero.
-			if (double.Parse(this.txtPrice.Text) == 0)
+			// result zero, and an emptied field shows its NullString, which counts as empty.
+			if (this.txtPrice.Text == this.txtPrice.NullString || double.Parse(this.txtPrice.Text) == 0)
 			{
 				MessageBox.Show("请输入住房单价！！");
 				this.txtPrice.Focus();
 				return ;
 			}
-			if (double.Parse(this.txtArea.Text) == 0)
+			if (this.txtArea.Text == this.txtArea.NullString || double.Parse(this.txtArea.Text) == 0)
 			{
 				MessageBox.Show("请输入住房面积！！");
 				this.txtArea.Focus();
@@ -1865,10 +1865,9 @@ namespace 购房按揭计算
 			// Strips "成" so that "8成" becomes 8. It counts tenths of the house price, which is why
 			// the loan below divides by 10.
 			decimal PercentSet = short.Parse(cmbPercent.Text.Replace("成", ""));
-			// Takes the digits before "年" as the year count. For example, "10年(120期)" has "年" at
-			// index 2, so removing from index 2 to the end leaves "10". Every item in cmbYear must
-			// keep this "N年(...)" shape, or short.Parse throws.
-			short Year = short.Parse(cmbYear.Text.ToString().Remove(cmbYear.Text.ToString().IndexOf("年"), cmbYear.Text.Length - cmbYear.Text.ToString().IndexOf("年")));
+			// Takes the digits before "年" as the year count. For example, "10年(120期)" gives "10",
+			// and a plain "10" typed into the box stays "10".
+			short Year = short.Parse(cmbYear.Text.Split('年')[0]);
 			int Month = Year * 12;
 			double Rate;
 			// Terms of 2 to 5 years use the lower annual rate, and 6 years and up use the higher
@@ -1932,15 +1931,14 @@ namespace 购房按揭计算
 		/// </summary>
 		private void btnCount2_Click(object sender, System.EventArgs e)
 		{
-			// Parsing Text rather than reading Value means an empty or null-string field throws
-			// here instead of being treated as zero.
-			if (double.Parse(this.txtPlanYear.Text) == 0)
+			// An emptied field shows its NullString; it is taken as empty before Text is parsed.
+			if (this.txtPlanYear.Text == this.txtPlanYear.NullString || double.Parse(this.txtPlanYear.Text) == 0)
 			{
 				MessageBox.Show("请输入您打算几年后买一套住房！！");
 				this.txtPlanYear.Focus();
 				return ;
 			}
-			if (double.Parse(this.txtNowPrice.Text) == 0)
+			if (this.txtNowPrice.Text == this.txtNowPrice.NullString || double.Parse(this.txtNowPrice.Text) == 0)
 			{
 				MessageBox.Show("请输入目前房子的价格！！");
 				this.txtNowPrice.Focus();
@@ -1948,25 +1946,25 @@ namespace 购房按揭计算
 			}
 			// A zero percentage is detected by comparing the displayed text with "0.00 %". This
 			// check depends on the exact format the control produces for zero.
-			if (string.Compare(this.txtPlanFirstPay.Text, "0.00 %", false) == 0)
+			if (this.txtPlanFirstPay.Text == this.txtPlanFirstPay.NullString || string.Compare(this.txtPlanFirstPay.Text, "0.00 %", false) == 0)
 			{
 				MessageBox.Show("请输入首付比率！！");
 				this.txtPlanFirstPay.Focus();
 				return ;
 			}
-			if (string.Compare(this.txtRisePercent.Text, "0.00 %", false) == 0)
+			if (this.txtRisePercent.Text == this.txtRisePercent.NullString || string.Compare(this.txtRisePercent.Text, "0.00 %", false) == 0)
 			{
 				MessageBox.Show("请输入预期房子每年上涨比率！！");
 				this.txtRisePercent.Focus();
 				return ;
 			}
-			if (string.Compare(this.txtRate.Text, "0.00 %", false) == 0)
+			if (this.txtRate.Text == this.txtRate.NullString || string.Compare(this.txtRate.Text, "0.00 %", false) == 0)
 			{
 				MessageBox.Show("请输入预期贷款年利率！！");
 				this.txtRate.Focus();
 				return ;
 			}
-			if (double.Parse(this.txtYear.Text) == 0)
+			if (this.txtYear.Text == this.txtYear.NullString || double.Parse(this.txtYear.Text) == 0)
 			{
 				MessageBox.Show("请输入贷款期限！！！");
 				this.txtYear.Focus();
@@ -1989,16 +1987,15 @@ namespace 购房按揭计算
 			RatePercent = decimal.Parse(this.txtRate.Text.ToString().Replace("%", ""));
 			short PYear = short.Parse(this.txtYear.Text);
 			string TextMsg = "";
-			// Monthly saving: one twelfth of the down-payment target (current price × share),
-			// divided by 1.08^(PlanYear - 1). For example, a price of 500000 with a 30 % share and
-			// 5 years gives 12500 / 1.08^4 ≈ 12500 / 1.3605 ≈ 9188. The 1.08 factor is fixed and
-			// does not use txtRisePercent.
-			PFirstpay = (decimal) (Convert.ToDouble( (PNowprice * PYearpay / 100 / 12)) / Math.Pow(1.08, (double) (PlanYear - 1)));
+			// Monthly saving: the down-payment target (current price × share) spread over the
+			// PlanYear × 12 months. For example, a price of 500000 with a 30 % share and 5 years
+			// gives 150000 / 60 = 2500.
+			PFirstpay = (decimal) (Convert.ToDouble( (PNowprice * PYearpay / 100 / 12)) / PlanYear);
 			// Later instalment: the loaned part of today's price, (1 - share) × price, is grown by
-			// (1 + annual rate)^(PlanYear - 1). It is then run through the annuity formula with
-			// the monthly rate RatePercent / 1200 over 12 × PYear months. A rate of zero is
-			// rejected above, so the final denominator is non-zero.
-			PMonthpay = (decimal) (Convert.ToDouble(((1 - (PYearpay / 100)) * PNowprice)) * Math.Pow(Convert.ToDouble(1 + (RatePercent / 100)), (double) (PlanYear - 1)) * Convert.ToDouble((RatePercent / 1200)) * Math.Pow(Convert.ToDouble(1 + (RatePercent / 1200)), (double) (12 * PYear)) / (Math.Pow(Convert.ToDouble(1 + (RatePercent / 1200)), (double) (12 * PYear)) - 1));
+			// the expected yearly rise, (1 + YearRate)^(PlanYear - 1). It is then run through the
+			// annuity formula with the monthly rate RatePercent / 1200 over 12 × PYear months. A
+			// rate of zero is rejected above, so the final denominator is non-zero.
+			PMonthpay = (decimal) (Convert.ToDouble(((1 - (PYearpay / 100)) * PNowprice)) * Math.Pow(Convert.ToDouble(1 + (YearRate / 100)), (double) (PlanYear - 1)) * Convert.ToDouble((RatePercent / 1200)) * Math.Pow(Convert.ToDouble(1 + (RatePercent / 1200)), (double) (12 * PYear)) / (Math.Pow(Convert.ToDouble(1 + (RatePercent / 1200)), (double) (12 * PYear)) - 1));
 			// The down payment shown is taken on today's price, not on a grown price.
 			PTotalpay = PYearpay / 100 * PNowprice;
 			TextMsg = TextMsg + "    为了达到自己的目标，从现在起您每月应存下" + Math.Round((PFirstpay), 2) + "元。\r\n\r\n";

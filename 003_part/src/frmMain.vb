@@ -28,11 +28,12 @@ Public Class frmMain
 		Dim RateBugleManyIncome() As Integer = {0, 2000, 7000}
 
 		Dim Tax As Decimal = 0
-		Dim CustIncome As Decimal = CDec(txtIncome.Text)
+		' An emptied field shows its NullString, which is read as 0.
+		Dim CustIncome As Decimal = CDec(txtIncome.Text.Replace(txtIncome.NullString, "0"))
 		' For every other category Insurance and Limit stay 0.
 		If cmbType.SelectedIndex = 0 Then
-			Insurance = CDec(txtInsurance.Text)
-			Limit = CDec(txtLimit.Text)
+			Insurance = CDec(txtInsurance.Text.Replace(txtInsurance.NullString, "0"))
+			Limit = CDec(txtLimit.Text.Replace(txtLimit.NullString, "0"))
 		End If
 
 		' These strings must match the cmbType items exactly; any other text leaves PayTax at 0.

@@ -3,11 +3,12 @@
 ' Compona.Drawing.ControlPaint.ControlStyle, as used by House.exe (002) and IncomeTax.exe (003).
 ' The editors are plain WinForms text boxes holding a Value. The programs read .Text and parse it
 ' (Double.Parse, Decimal.Parse, Int16.Parse, CDec, and a percent field minus its "%"), so Text
-' always shows the value in exactly that shape, in the current culture and without grouping:
-' currency and decimal editors "1234.50", integer editors "12", percent editors "30.00 %"
-' (Value 0.3; zero shows as "0.00 %", which House.exe tests for). Prefix and postfix (" USD")
-' are kept but not shown, since the code parses the whole Text. An emptied or unreadable field
-' goes back to a number when it is left (empty reads as 0), and only number keys are taken.
+' always shows the value in exactly that shape, with the editor's DecimalSymbol and without
+' grouping: currency and decimal editors "1234.50", integer editors "12", percent editors
+' "30.00 %" (Value 0.3; zero shows as "0.00 %", which House.exe tests for). Prefix and postfix
+' (" USD") are kept but not shown, since the code parses the whole Text. An emptied field shows
+' NullString where AllowNull is set (else 0), an unreadable one goes back to its number when it
+' is left, and only number keys are taken.
 Imports System.Globalization
 
 Namespace Compona.Drawing
@@ -87,6 +88,7 @@ Namespace Compona.Windows.Forms
         Inherits EditControlBase
 
         Private _value As Double
+        Private _null As Boolean
         Private _showing As Boolean
 
         Public Sub New()
@@ -114,6 +116,7 @@ Namespace Compona.Windows.Forms
             End Get
             Set(value As Double)
                 _value = value
+                _null = False
                 ShowValue()
             End Set
         End Property
@@ -126,7 +129,7 @@ Namespace Compona.Windows.Forms
             End Get
             Set(value As String)
                 Dim number As Double
-                If TryRead(value, number) Then _value = number
+                If TryRead(value, number) Then _value = number : _null = AllowNull AndAlso IsEmpty(value)
                 ShowValue()
             End Set
         End Property
@@ -147,33 +150,54 @@ Namespace Compona.Windows.Forms
             End Get
         End Property
 
+        ''' <summary>The culture's number format; editors with decimals use their DecimalSymbol.</summary>
+        Protected Overridable ReadOnly Property Format As NumberFormatInfo
+            Get
+                Return CultureInfo.CurrentCulture.NumberFormat
+            End Get
+        End Property
+
         Private Sub ShowValue()
             If _showing Then Return
             _showing = True
             Try
+                If _null Then
+                    MyBase.Text = NullString
+                    Return
+                End If
                 Dim shown As Double = _value * ShownPerUnit
                 If Decimals >= 0 Then shown = Math.Round(shown, Decimals, MidpointRounding.AwayFromZero)
                 Dim pattern As String = If(Decimals > 0, "0." & New String("0"c, Decimals), If(Decimals = 0, "0", "0.##########"))
-                MyBase.Text = shown.ToString(pattern, CultureInfo.CurrentCulture) & Suffix
+                MyBase.Text = shown.ToString(pattern, Format) & Suffix
             Finally
                 _showing = False
             End Try
         End Sub
 
-        Private Function TryRead(text As String, ByRef number As Double) As Boolean
+        Private Function Bare(text As String) As String
             Dim s As String = If(text, "")
             If ValuePrefix <> "" Then s = s.Replace(ValuePrefix, "")
             If ValuePostfix <> "" Then s = s.Replace(ValuePostfix, "")
             s = s.Replace("%", "").Replace(ChrW(160), "").Trim()
-            If GroupSymbol <> ChrW(0) AndAlso GroupSymbol <> CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator(0) Then
+            If GroupSymbol <> ChrW(0) AndAlso GroupSymbol <> Format.NumberDecimalSeparator(0) Then
                 s = s.Replace(GroupSymbol, "")
             End If
-            If s = "" OrElse (NullString <> "" AndAlso s = NullString) Then
+            Return s
+        End Function
+
+        ''' <summary>Empty, or showing NullString: no number.</summary>
+        Private Function IsEmpty(text As String) As Boolean
+            Dim s As String = Bare(text)
+            Return s = "" OrElse (NullString <> "" AndAlso s = NullString)
+        End Function
+
+        Private Function TryRead(text As String, ByRef number As Double) As Boolean
+            If IsEmpty(text) Then
                 number = 0
                 Return True
             End If
             Dim parsed As Double
-            If Not Double.TryParse(s, NumberStyles.Number, CultureInfo.CurrentCulture, parsed) Then Return False
+            If Not Double.TryParse(Bare(text), NumberStyles.Number, Format, parsed) Then Return False
             If Decimals >= 0 Then parsed = Math.Round(parsed, Decimals, MidpointRounding.AwayFromZero)
             number = parsed / ShownPerUnit
             Return True
@@ -187,7 +211,7 @@ Namespace Compona.Windows.Forms
 
         Protected Overrides Sub OnTextChanged(e As EventArgs)
             Dim number As Double
-            If Not _showing AndAlso TryRead(MyBase.Text, number) Then _value = number
+            If Not _showing AndAlso TryRead(MyBase.Text, number) Then _value = number : _null = AllowNull AndAlso IsEmpty(MyBase.Text)
             MyBase.OnTextChanged(e)
         End Sub
 
@@ -195,7 +219,7 @@ Namespace Compona.Windows.Forms
         ''' and editing keys.</summary>
         Protected Overrides Sub OnKeyPress(e As Global.System.Windows.Forms.KeyPressEventArgs)
             Dim c As Char = e.KeyChar
-            Dim separator As String = CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator
+            Dim separator As String = Format.NumberDecimalSeparator
             If Not (Char.IsControl(c) OrElse Char.IsDigit(c) OrElse c = "-"c OrElse c = "%"c OrElse c = " "c _
                     OrElse (Decimals <> 0 AndAlso separator.IndexOf(c) >= 0)) Then
                 e.Handled = True
@@ -210,6 +234,15 @@ Namespace Compona.Windows.Forms
 
         Public Property DecimalSymbol As Char = "."c
         Public Property FormatDecimals As Boolean = True
+
+        Protected Overrides ReadOnly Property Format As NumberFormatInfo
+            Get
+                Dim f As NumberFormatInfo = CType(CultureInfo.CurrentCulture.NumberFormat.Clone(), NumberFormatInfo)
+                f.NumberDecimalSeparator = DecimalSymbol
+                If GroupSymbol <> ChrW(0) Then f.NumberGroupSeparator = GroupSymbol
+                Return f
+            End Get
+        End Property
 
         Protected Overrides ReadOnly Property Decimals As Integer
             Get

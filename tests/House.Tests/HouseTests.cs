@@ -67,6 +67,16 @@ namespace House.Tests
             Assert.Equal(Money(r / (1 - 1 / Math.Pow(1 + r, months)) * 100000), Shown("txtMonthPay"));
         }
 
+        [Fact]
+        public void Mortgage_TakesAFractionalArea()
+        {
+            Mortgage("4000", "87.5", "5成", "10年(120期)");
+            Assert.Null(MessageBoxes.Answer(() => Press("btnCoun1t"), wanted: false));
+            Assert.Equal(Money(350000), Shown("txtHouseTotal"));
+            Assert.Equal(Money(175000), Shown("txtLoanTotal"));
+        }
+
+        // An emptied field shows its "{null}" placeholder and counts as empty.
         [Theory]
         [InlineData("", "100", "请输入住房单价！！")]
         [InlineData("5000", "", "请输入住房面积！！")]
@@ -105,29 +115,33 @@ namespace House.Tests
         [Fact]
         public void Plan_WritesMonthlySavingDownPaymentAndInstalment()
         {
-            Plan("5", "500000", "30", "5", "5.04", "20");
+            Plan("5", "500000", "30", "3", "5.04", "20");
             Assert.Equal("30.00 %", Shown("txtPlanFirstPay"));
             Press("btnCount2");
+            // 150000 saved over 60 months; the 350000 loaned grows by 3 % a year for 4 years and is
+            // repaid at 5.04 % over 240 months.
             Assert.Equal(
-                $"    为了达到自己的目标，从现在起您每月应存下{9187.87m}元。\r\n\r\n" +
+                $"    为了达到自己的目标，从现在起您每月应存下{2500m}元。\r\n\r\n" +
                 $"    5年后您的资金额就能达到贷款买房子需要支付的首期额{150000.00m}元啦！ \r\n\r\n" +
-                $"    若申请贷款购买目前的房子，您每月的贷款还款额应为{2821.34m}元。 \r\n\r\n" +
+                $"    若申请贷款购买目前的房子，您每月的贷款还款额应为{2608.46m}元。 \r\n\r\n" +
                 "    为了您理想中的家园，加油哦^_^",
                 Shown("txtResult"));
         }
 
-        // The fields are checked in screen order; a percentage counts as empty while it shows "0.00 %".
+        // The fields are checked in screen order; a percentage counts as empty while it shows "0.00 %"
+        // or, emptied, its "{null}" placeholder.
         [Theory]
-        [InlineData("txtPlanYear", "请输入您打算几年后买一套住房！！")]
-        [InlineData("txtNowPrice", "请输入目前房子的价格！！")]
-        [InlineData("txtPlanFirstPay", "请输入首付比率！！")]
-        [InlineData("txtRisePercent", "请输入预期房子每年上涨比率！！")]
-        [InlineData("txtRate", "请输入预期贷款年利率！！")]
-        [InlineData("txtYear", "请输入贷款期限！！！")]
-        public void Plan_WithAZeroField_AsksForIt(string field, string message)
+        [InlineData("txtPlanYear", "0", "请输入您打算几年后买一套住房！！")]
+        [InlineData("txtNowPrice", "0", "请输入目前房子的价格！！")]
+        [InlineData("txtPlanFirstPay", "0", "请输入首付比率！！")]
+        [InlineData("txtRisePercent", "0", "请输入预期房子每年上涨比率！！")]
+        [InlineData("txtRate", "0", "请输入预期贷款年利率！！")]
+        [InlineData("txtRate", "", "请输入预期贷款年利率！！")]
+        [InlineData("txtYear", "0", "请输入贷款期限！！！")]
+        public void Plan_WithAZeroField_AsksForIt(string field, string typed, string message)
         {
             Plan("5", "500000", "30", "5", "5.04", "20");
-            Type(field, "0");
+            Type(field, typed);
             Assert.Equal(message, MessageBoxes.Answer(() => Press("btnCount2")));
             Assert.Equal("", Shown("txtResult"));
         }

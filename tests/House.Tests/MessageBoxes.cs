@@ -13,12 +13,13 @@ namespace House.Tests
     /// Answers the message box that an action opens. MessageBox.Show is modal: it runs its own
     /// message loop on the test's thread, so a WinForms timer started before the action ticks inside
     /// that loop, finds the newest open form that was not open before, records its message and
-    /// clicks its button. If no box opens, the action simply returns and the test fails; a box that
-    /// will not close is disposed at the time limit, so the test fails instead of hanging.
+    /// clicks its button. If no box opens, the action simply returns and the test fails (or, where no
+    /// box is wanted, gets null); a box that will not close is disposed at the time limit, so the test
+    /// fails instead of hanging.
     /// </summary>
     internal static class MessageBoxes
     {
-        public static string Answer(Action action, int seconds = 10)
+        public static string Answer(Action action, int seconds = 10, bool wanted = true)
         {
             var before = Application.OpenForms.Cast<Form>().ToList();
             var deadline = DateTime.UtcNow.AddSeconds(seconds);
@@ -53,7 +54,7 @@ namespace House.Tests
                 timer.Start();
                 action();
             }
-            Assert.True(message != null, "no message box was shown");
+            if (wanted) Assert.True(message != null, "no message box was shown");
             return message;
         }
     }

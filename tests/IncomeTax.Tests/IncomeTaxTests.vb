@@ -46,6 +46,7 @@ Public Class IncomeTaxTests
     <InlineData("3600", "0", "1600", 175, 3425)>          ' a band's bound belongs to the band above: 2000 at 15 % less 125
     <InlineData("201600", "0", "1600", 74625, 126975)>    ' the top band has no upper limit: 200000 at 45 % less 15375
     <InlineData("1000", "0", "1600", 0, 1000)>            ' below the deduction the negative tax shows as 0
+    <InlineData("5000", "", "1600", 385, 4615)>           ' an emptied field shows "{null}" and counts as 0
     Public Sub Salary_ShowsTaxAndIncomeAfterTax(income As String, insurance As String, deduction As String, tax As Double, afterTax As Double)
         Count(0, income, insurance, deduction)
         AssertShown(tax, afterTax)
