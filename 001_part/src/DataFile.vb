@@ -3,8 +3,8 @@ Option Explicit On
 Imports System.Xml
 Imports System.IO
 ''' <summary>
-''' File tools for the database. The helpers below show or swallow their own errors instead of
-''' throwing, so callers see few exceptions.
+''' File tools for the database. The helpers below swallow their own errors instead of throwing,
+''' except a failed copy, which CopyFiles throws to its caller.
 ''' </summary>
 Public Class DataFile
     '******************************************************
@@ -19,8 +19,10 @@ Public Class DataFile
     Public Function CompactDatabase(ByVal strDatabase As String) As Boolean
         Dim objEngine As New JRO.JetEngine
         ' The order matters. A copy is saved first so UNDO can restore it, because the live file
-        ' is deleted before the compacted copy replaces it.
+        ' is deleted before the compacted copy replaces it. A backup left by an earlier run is
+        ' deleted first, so UNDO never restores it; a failed copy throws, so UNDO runs.
         Try
+            DeleteFiles("backupMoney.ZensaZo")
             CopyFiles(strDatabase, "backupMoney.ZensaZo")
             ' Clears any leftover temporary file from an earlier run before compacting.
             DeleteFiles("tmpMoney.ZensaZo")
@@ -58,9 +60,8 @@ Public Class DataFile
         strFileName = Format(Now, "yyyy-MM-dd_HH-mm-ss") & ".ZensaZo"
         Try
             CopyFiles(strSourcePath, strPath & "\" & strFileName)
-            ' True only means nothing escaped. A missing source is skipped and a failed copy is
-            ' reported by CopyFiles, and both still return True.
-            Return True
+            ' A missing source is skipped by CopyFiles, and then no backup file is there.
+            Return File.Exists(strPath & "\" & strFileName)
         Catch ex As Exception
             Return False
         End Try
@@ -158,12 +159,12 @@ Public Class DataFile
     '******************************************************
     Private Sub CopyFiles(ByVal strSourcePath As String, ByVal strDestPath As String)
         ' Dir returns an empty string for a missing file, so a missing source is skipped silently.
-        ' FileCopy overwrites the destination.
+        ' FileCopy overwrites the destination. A failed copy throws to the caller.
         If Len(Dir(strSourcePath)) > 0 Then
             Try
                 FileCopy(strSourcePath, strDestPath)
             Catch ex As Exception
-                MsgBox(ex.Message)
+                Throw
             End Try
         End If
     End Sub

@@ -23,8 +23,9 @@ Public Class CheckUpdate
     '******************************************************
 
     Public Function CanConnect() As Boolean
+        Dim xtrXmlText As XmlTextReader = Nothing
         Try
-            Dim xtrXmlText As New XmlTextReader(Configuration.ConfigurationManager.AppSettings("UpdateUrl"))
+            xtrXmlText = New XmlTextReader(Configuration.ConfigurationManager.AppSettings("UpdateUrl"))
             ' Stops the reader from fetching external DTDs or entities.
             xtrXmlText.XmlResolver = Nothing
             Dim blnVersion As Boolean = False
@@ -77,6 +78,8 @@ Public Class CheckUpdate
         Catch ex As Exception
             MsgBox(ex.Message)
             boolConnect = False
+        Finally
+            If xtrXmlText IsNot Nothing Then xtrXmlText.Close()
         End Try
         Return boolConnect
     End Function

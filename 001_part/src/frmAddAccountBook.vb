@@ -70,7 +70,7 @@ Public Class frmAddAccountBook
         If Msg = MsgBoxResult.Yes Then
             Dim strSQL As String
             strSQL = "Insert into AccountBook(AccountBookName,AccountBalance,AccountBookMemo) " & _
-                    "Values( '" & Replace(txtAccountBookName.Text, "'", "''") & "'," & clAccountBalance.Text & ",'" & Replace(memoAccountBook.Text, "'", "''") & "')"
+                    "Values( '" & Replace(txtAccountBookName.Text, "'", "''") & "'," & CDec(clAccountBalance.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(memoAccountBook.Text, "'", "''") & "')"
             DoSQLExecute(strSQL)
             ' txtFlag is "Balance" only when initTotalCount loaded an existing book, and that book
             ' is marked settled only after the new one is inserted.

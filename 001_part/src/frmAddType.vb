@@ -25,7 +25,8 @@ Public Class frmAddType
         End If
 
         ' A blank default becomes 0 so CDbl below does not fail and the insert never gets an empty
-        ' value in place of the number.
+        ' value in place of the number. The insert writes the number as it was read, without
+        ' thousands separators.
         If Len(clTypeDefault.Text) = 0 Then
             clTypeDefault.Text = 0
         End If
@@ -46,7 +47,7 @@ Public Class frmAddType
         intResult = MsgBox("您是否确定要添加新费用类型？", MsgBoxStyle.YesNo, "确认添加")
 
         If intResult = MsgBoxResult.Yes Then
-            strSQL = "Insert into Type(TypeName,InOut,TypeMemo,TypeDefault) Values( '" & Replace(txtTypeName.Text, "'", "''") & "'," & rdInOut.Text & ",'" & Replace(memoType.Text, "'", "''") & "'," & clTypeDefault.Text & ")"
+            strSQL = "Insert into Type(TypeName,InOut,TypeMemo,TypeDefault) Values( '" & Replace(txtTypeName.Text, "'", "''") & "'," & rdInOut.Text & ",'" & Replace(memoType.Text, "'", "''") & "'," & CDec(clTypeDefault.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
 
             Call DoSQLExecute(strSQL)
 

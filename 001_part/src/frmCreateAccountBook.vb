@@ -100,8 +100,8 @@ Public Class frmCreateAccountBook
         m = MsgBox("您是否确定要修改该记帐本信息？", MsgBoxStyle.YesNo, "确认修改")
         If m = MsgBoxResult.Yes Then
             ' Single quotes are doubled in name and memo; balance and ID go in unquoted as
-            ' numbers.
-            strSQL = "Update AccountBook Set AccountBookName = '" & Replace(txtAccountBookName.Text, "'", "''") & "',AccountBalance = " & clAccountBalance.Text & ",AccountBookMemo = '" & Replace(memoAccountBook.Text, "'", "''") & "' Where AccountBookID = " & txtTmpAccountBookID.Text
+            ' numbers, the balance as it was read, without thousands separators.
+            strSQL = "Update AccountBook Set AccountBookName = '" & Replace(txtAccountBookName.Text, "'", "''") & "',AccountBalance = " & CDec(clAccountBalance.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",AccountBookMemo = '" & Replace(memoAccountBook.Text, "'", "''") & "' Where AccountBookID = " & txtTmpAccountBookID.Text
 
             DoSQLExecute(strSQL)
 
@@ -179,6 +179,7 @@ Public Class frmCreateAccountBook
             txtAccountBookName.Text = ""
             clAccountBalance.Text = 0
             memoAccountBook.Text = ""
+            txtTmpAccountBookID.Text = ""
             boolDealAccountBook = True
         End If
     End Sub

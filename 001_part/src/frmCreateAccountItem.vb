@@ -81,7 +81,7 @@ Partial Public Class frmCreateAccountItem
                     "AccountBookID" & _
                     ") Values('" & _
                     dtAccountDate.Text & "'," & _
-                    clAccountSum.Text & ",'" & _
+                    CDec(clAccountSum.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & _
                     Replace(memoAccount.Text, "'", "''") & "'," & _
                     cmbAccountType.Value & "," & _
                     txtTmpAccountBookID.Text & ")"

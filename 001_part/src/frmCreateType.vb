@@ -120,7 +120,7 @@ Public Class frmCreateType
             SQL = "Update Type Set TypeName = '" & Replace(txtTypeName.Text, "'", "''") & "'," & _
                   "InOut = " & rdInOut.Text & "," & _
                   "TypeMemo = '" & Replace(memoType.Text, "'", "''") & "'," & _
-                  "TypeDefault = " & clTypeDefault.Text & " " & _
+                  "TypeDefault = " & CDec(clTypeDefault.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & " " & _
                   "Where TypeID = " & txtTmpTypeID.Text
             DoSQLExecute(SQL)
             MessageBox.Show("该费用类型属性已经修改成功！")
@@ -168,8 +168,9 @@ Public Class frmCreateType
             DoSQLExecute(SQL)
             MessageBox.Show("该费用类型属性已被删除！")
             initlvAccountType()
-            ' Clearing the name blocks another delete until a row is selected again.
+            ' Clearing the name and ID blocks another delete or change until a row is selected again.
             txtTypeName.Text = ""
+            txtTmpTypeID.Text = ""
             memoType.Text = ""
             boolDealAccountType = True
         End If

@@ -125,7 +125,7 @@ Public Class frmEditUser
                 ' 嵌套节
                 xmlWriter.WriteElementString("AutoLogin", "False")
                 xmlWriter.WriteElementString("Name", strUserName)
-                xmlWriter.WriteElementString("PassWord", strPwdMd5)
+                xmlWriter.WriteElementString("PassWord", "")
                 xmlWriter.WriteEndElement()
 
                 xmlWriter.WriteEndDocument()

@@ -181,7 +181,7 @@ Public Class frmLogin
                 XmlWrite.WriteStartElement("User")
                 XmlWrite.WriteElementString("AutoLogin", "False")
                 XmlWrite.WriteElementString("Name", strUserName)
-                XmlWrite.WriteElementString("PassWord", strPwdMd5)
+                XmlWrite.WriteElementString("PassWord", "")
                 XmlWrite.WriteEndElement()
                 XmlWrite.WriteEndDocument()
                 XmlWrite.Close()
@@ -193,12 +193,13 @@ Public Class frmLogin
     End Sub
 
     Private Sub GetAutoLoginXML()
+        Dim objXMLRead As Xml.XmlTextReader = Nothing
         Try
             '读取自动登录XML文件
             Dim objFileInfo As IO.FileInfo
             objFileInfo = New IO.FileInfo(Application.StartupPath & "\UserInfo.xml")
             If objFileInfo.Exists = True Then
-                Dim objXMLRead As New Xml.XmlTextReader(Application.StartupPath & "\UserInfo.xml")
+                objXMLRead = New Xml.XmlTextReader(Application.StartupPath & "\UserInfo.xml")
                 objXMLRead.XmlResolver = Nothing
                 objXMLRead.Read()
 
@@ -251,6 +252,8 @@ Public Class frmLogin
             End If
 
         Catch ex As Exception
+        Finally
+            If objXMLRead IsNot Nothing Then objXMLRead.Close()
         End Try
     End Sub
 

@@ -972,7 +972,7 @@ Partial Public Class frmMain
             ' literal. AccountRecordDate is set by the database's Now(), separately from the
             ' entry date.
             strSql = "Update Account Set AccountDate = '" & dtAccountDate.Text & "' " _
-                    & ",AccountSum = " & clAccountSum.Text _
+                    & ",AccountSum = " & CDec(clAccountSum.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) _
                     & ",AccountMemo = '" & Replace(memoAccount.Text, "'", "''") & "' " _
                     & ",TypeID = " & cmbAccountType.Value _
                     & ",AccountRecordDate = Now() Where AccountID = " & txtTmpAccountID.Text

@@ -94,7 +94,6 @@ Public Class frmTurboSearch
     '-----------------------------------------------------初始化支出费用类型列表[string-收入/支出]-----------------------------------------------
     '----------------------------------------------------------------------------------------------------------------------
     Private Sub initAccountType(ByVal Type As String)
-        Me.icmbAccountType2.Dispose()
         Me.icmbAccountType2.Properties.Items.Clear()
         Dim dataRow As System.Data.OleDb.OleDbDataReader
         Dim strSql As String = ""
@@ -208,7 +207,7 @@ Public Class frmTurboSearch
 
             '判断金额下限
             If Len(barAccountSum1.EditValue) <> 0 And barAccountSum1.EditValue <> "0" Then
-                strCondition = strCondition & " And AccountSum >= " & barAccountSum1.EditValue & ""
+                strCondition = strCondition & " And AccountSum >= " & CDec(barAccountSum1.EditValue).ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
                 strFilter = strFilter & "费用金额大于等于" & barAccountSum1.EditValue & "；"
             Else
                 strFilter = strFilter & "费用金额下限无限制；"
@@ -216,13 +215,14 @@ Public Class frmTurboSearch
 
             '判断金额上限
             If Len(barAccountSum2.EditValue) <> 0 And barAccountSum2.EditValue <> "0" Then
-                strCondition = strCondition & " And AccountSum <= " & barAccountSum2.EditValue & ""
+                strCondition = strCondition & " And AccountSum <= " & CDec(barAccountSum2.EditValue).ToString(System.Globalization.CultureInfo.InvariantCulture) & ""
                 strFilter = strFilter & "费用金额小于等于" & barAccountSum2.EditValue & "。"
             Else
                 strFilter = strFilter & "费用金额上限限无限制。"
             End If
         Catch ex As Exception
             MsgBox("查询条件有问题，请重新设置！")
+            Exit Sub
         End Try
 
         lblFilter.Text = strFilter
@@ -344,7 +344,7 @@ Public Class frmTurboSearch
         If intAnswer = vbYes Then
             Dim sqlString As String
             sqlString = "Update Account Set AccountDate = '" & dtAccountDate.Text & "' ," & _
-                    "AccountSum = " & clAccountSum.Text & "," & _
+                    "AccountSum = " & CDec(clAccountSum.Text).ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & _
                     "AccountMemo = '" & Replace(memoAccount.Text, "'", "''") & "' ," & _
                     "TypeID = " & cmbAccountType.Value & "," & _
                     "AccountRecordDate = Now()" & _

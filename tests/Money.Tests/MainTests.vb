@@ -29,6 +29,8 @@ Public Class MainTests
         Dim times As Integer = CInt(Scalar("Select UserLoginTimes From Admin"))
         Assert.Equal("欢迎admin的第" & times & "次登录", status)
         Assert.StartsWith("当前时间：", clock)
+        ' Not remembered: the file keeps no password hash.
+        Assert.Contains("<PassWord />", File.ReadAllText(Path.Combine(Folder, "UserInfo.xml")))
 
         ' The next login counts one more.
         Ui.Run(Sub()

@@ -65,7 +65,7 @@ Public Class TypeUserTests
                    m.menuAddAccountType.PerformClick()
                    m.btnEditType.PerformClick()
                    m.btnCreateAccount.PerformClick()
-               End Sub, Program.Login(), AddType("甲", True, "12.5", "备注"), "Yes", "OK", AddType("乙"), "Yes", "OK", AddType("丙"), "Yes", "OK",
+               End Sub, Program.Login(), AddType("甲", True, "1,012.5", "备注"), "Yes", "OK", AddType("乙"), "Yes", "OK", AddType("丙"), "Yes", "OK",
                Act(Sub(f) Ui.Click(f, "新建")), AddType("丁"), "Yes", "OK", Act(Sub(f) Ui.Click(f, "关闭")),
                Act(Sub(f)
                        Dim d As frmCreateAccountItem = CType(f, frmCreateAccountItem)
@@ -73,9 +73,9 @@ Public Class TypeUserTests
                        seen.Add(CType(d.cmbAccountType.SelectedItem, ImageComboBoxItem).ImageIndex & "|" & d.clAccountSum.Text)
                        Ui.Click(f, "btnCancle")
                    End Sub))
-        Assert.Equal({"0|12.5"}, seen.ToArray())
+        Assert.Equal({"0|1012.5"}, seen.ToArray())
         Assert.Equal("0其他收入,0奖金,0工资,0甲,1丁,1丙,1乙,1交通,1住房,1其他支出,1购物,1通讯,1餐饮", Types(m))
-        Assert.Equal("-1|12.5|备注", Sql("SELECT InOut || '|' || TypeDefault || '|' || TypeMemo FROM Type WHERE TypeName = '甲'"))
+        Assert.Equal("-1|1012.5|备注", Sql("SELECT InOut || '|' || TypeDefault || '|' || TypeMemo FROM Type WHERE TypeName = '甲'"))
         Assert.Equal("0|0|", Sql("SELECT InOut || '|' || TypeDefault || '|' || TypeMemo FROM Type WHERE TypeName = '丁'"))
         Assert.Equal(4, Ui.Messages.FindAll(Function(s) s = "新费用类型属性已经创建成功！").Count)
     End Sub
@@ -136,6 +136,7 @@ Public Class TypeUserTests
                       "该费用类型已经存在，请重新设置！", "配置费用列表", "您是否确定要修改该费用类型属性？", "该费用类型属性已经修改成功！", "配置费用列表"}, Ui.Messages.ToArray())
         Assert.Equal("1|改", Sql("SELECT count(*) || '|' || group_concat(TypeMemo) FROM Type WHERE TypeName IN ('餐饮')"))
     End Sub
+    ' A Chinese password is told apart from another of the same length.
     <Fact> Public Sub EditUserSavesNameLookAndPasswordForTheNextLogin()
         Dim m As frmMain = Nothing
         Dim seen As New List(Of String)
@@ -148,15 +149,15 @@ Public Class TypeUserTests
                    m = New frmMain
                    m.Show()
                    seen.Add(m.barManager1.GetController().PaintStyleName & "|" & m.iLoginStatus.Caption)
-               End Sub, Program.Login(), EditUser("admin", "小林", "pw1", "pw1", "Office2003", True, seen), "OK",
-               Program.Login(), "OK", Program.Login("小林", "pw1"))
+               End Sub, Program.Login(), EditUser("admin", "小林", "密码", "密码", "Office2003", True, seen), "OK",
+               Program.Login(), "OK", Program.Login("小林", "口令"), "OK", Program.Login("小林", "密码"))
         Assert.Equal("admin|WindowsXP", seen(0))
         Assert.Contains("<AutoLogin>True</AutoLogin>", seen(1))
         Assert.Contains("<Name>小林</Name>", seen(1))
-        Assert.Contains("<PassWord>" & New MD5().GetMD5("pw1") & "</PassWord>", seen(1))
+        Assert.Contains("<PassWord>" & New MD5().GetMD5("密码") & "</PassWord>", seen(1))
         Assert.Equal("Office2003|欢迎小林的第2次登录", seen(2))
-        Assert.Equal({"用户登录", "维护帐号", "帐号信息已经更改成功！", "用户登录", "用户名、密码不正确，请重试！", "用户登录"}, Ui.Messages.ToArray())
-        Assert.Equal("小林|" & New MD5().GetMD5("pw1") & "|Office2003", Sql("SELECT UserName || '|' || UserPassword || '|' || UserLookAndFeel FROM Admin"))
+        Assert.Equal({"用户登录", "维护帐号", "帐号信息已经更改成功！", "用户登录", "用户名、密码不正确，请重试！", "用户登录", "用户名、密码不正确，请重试！", "用户登录"}, Ui.Messages.ToArray())
+        Assert.Equal("小林|" & New MD5().GetMD5("密码") & "|Office2003", Sql("SELECT UserName || '|' || UserPassword || '|' || UserLookAndFeel FROM Admin"))
     End Sub
 
     <Fact> Public Sub EditUserChecksOldPasswordNewPasswordsAndName()
@@ -173,7 +174,7 @@ Public Class TypeUserTests
                       "请确认两次输入的新密码是否一致！", "维护帐号", "您输入的原密码不正确，请重新确认！", "维护帐号", "帐号信息已经更改成功！"}, Ui.Messages.ToArray())
         Assert.Equal("林|" & New MD5().GetMD5("admin") & "|OfficeXP", Sql("SELECT UserName || '|' || UserPassword || '|' || UserLookAndFeel FROM Admin"))
         Assert.Contains("<AutoLogin>True</AutoLogin>", before)
-        Assert.Equal(before.Replace("True", "False").Replace("admin", "林"), File.ReadAllText(xml))
+        Assert.Equal(before.Replace("True", "False").Replace("admin", "林").Replace("<PassWord>" & New MD5().GetMD5("admin") & "</PassWord>", "<PassWord />"), File.ReadAllText(xml))
     End Sub
 
     <Fact> Public Sub PaintStyleItemsSwitchTheLookAndTheSavedLookIsAppliedAtStart()
