@@ -161,11 +161,7 @@ Public Class DataFile
         ' Dir returns an empty string for a missing file, so a missing source is skipped silently.
         ' FileCopy overwrites the destination. A failed copy throws to the caller.
         If Len(Dir(strSourcePath)) > 0 Then
-            Try
-                FileCopy(strSourcePath, strDestPath)
-            Catch ex As Exception
-                Throw
-            End Try
+            FileCopy(strSourcePath, strDestPath)
         End If
     End Sub
 

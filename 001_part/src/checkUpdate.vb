@@ -73,7 +73,6 @@ Public Class CheckUpdate
                         If blnUrl Then strReleaseUrl = xtrXmlText.Value
                 End Select
             End While
-            xtrXmlText.Close()
             boolConnect = True
         Catch ex As Exception
             MsgBox(ex.Message)

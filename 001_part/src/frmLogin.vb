@@ -248,7 +248,6 @@ Public Class frmLogin
                             End If
                     End Select
                 Loop
-                objXMLRead.Close()
             End If
 
         Catch ex As Exception
