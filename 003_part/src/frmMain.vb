@@ -19,15 +19,15 @@ Public Class frmMain
 		Dim RateArr() As Integer = {5, 10, 15, 20, 25, 30, 35, 40, 45}
 		' Quick deductions per bracket: a taxable 3000 falls in index 2, so 3000 * 15 / 100 - 125
 		' = 325.
-		Dim RateBugle() As Integer = {0, 25, 125, 375, 1375, 3375, 6375, 10375, 15375}
+		Dim QuickDeduction() As Integer = {0, 25, 125, 375, 1375, 3375, 6375, 10375, 15375}
 		Dim LimitRateSmall() As Integer = {5000, 10000, 30000, 50000, 50000}
 		Dim RateArrSmall() As Integer = {5, 10, 20, 30, 35}
-		Dim RateBugleSmall() As Integer = {0, 250, 1250, 4250, 6750}
+		Dim QuickDeductionSmall() As Integer = {0, 250, 1250, 4250, 6750}
 		Dim LimitManyIncome() As Integer = {20000, 50000, 50000}
 		Dim RateManyIncome() As Integer = {20, 30, 40}
-		Dim RateBugleManyIncome() As Integer = {0, 2000, 7000}
+		Dim QuickDeductionManyIncome() As Integer = {0, 2000, 7000}
 
-		Dim Tax As Decimal = 0
+		Dim Taxable As Decimal = 0
 		' An emptied field shows its NullString, which is read as 0.
 		Dim CustIncome As Decimal = CDec(txtIncome.Text.Replace(txtIncome.NullString, "0"))
 		' For every other category Insurance and Limit stay 0.
@@ -39,21 +39,21 @@ Public Class frmMain
 		' These strings must match the cmbType items exactly; any other text leaves PayTax at 0.
 		Select Case cmbType.Text
 			Case "工资、薪金所得"   '工资、薪金所得
-				Tax = CustIncome - Insurance - Limit
-				Rate = GetRate(Tax, LimitRate)
-				PayTax = Tax * RateArr(Rate) / 100 - RateBugle(Rate)
+				Taxable = CustIncome - Insurance - Limit
+				Rate = GetRate(Taxable, LimitRate)
+				PayTax = Taxable * RateArr(Rate) / 100 - QuickDeduction(Rate)
 
 			Case "个体工商户的生产、经营所得 (年度)"  '个体工商户的生产、经营所得
 				Limit = 0
-				Tax = CustIncome - Limit * 12
-				Rate = GetRate(Tax, LimitRateSmall)
-				PayTax = Tax * RateArrSmall(Rate) / 100 - RateBugleSmall(Rate)
+				Taxable = CustIncome - Limit * 12
+				Rate = GetRate(Taxable, LimitRateSmall)
+				PayTax = Taxable * RateArrSmall(Rate) / 100 - QuickDeductionSmall(Rate)
 
 			Case "对企事业单位的承包经营、承租经营所得 (年度)"  '对企事业单位的承包经营、承租经营所得
 				Limit = 800
-				Tax = CustIncome - Limit * 12
-				Rate = GetRate(Tax, LimitRateSmall)
-				PayTax = Tax * RateArrSmall(Rate) / 100 - RateBugleSmall(Rate)
+				Taxable = CustIncome - Limit * 12
+				Rate = GetRate(Taxable, LimitRateSmall)
+				PayTax = Taxable * RateArrSmall(Rate) / 100 - QuickDeductionSmall(Rate)
 
 			Case "劳务报酬所得"    '劳务报酬所得
 				If CustIncome <= 4000 Then
@@ -61,9 +61,9 @@ Public Class frmMain
 				Else
 					' Above 4000 a fifth is deducted first: 25000 gives 20000, bracket 1, so 20000
 					' * 30 / 100 - 2000 = 4000.
-					Tax = CustIncome * 0.8
-					Rate = GetRate(Tax, LimitManyIncome)
-					PayTax = Tax * RateManyIncome(Rate) / 100 - RateBugleManyIncome(Rate)
+					Taxable = CustIncome * 0.8
+					Rate = GetRate(Taxable, LimitManyIncome)
+					PayTax = Taxable * RateManyIncome(Rate) / 100 - QuickDeductionManyIncome(Rate)
 				End If
 
 			Case "稿酬所得"    '稿酬所得
@@ -105,21 +105,21 @@ Public Class frmMain
 			PayTax = Math.Round(PayTax, 2)
 		End If
 
-		Dim Afters As Decimal
+		Dim IncomeAfterTax As Decimal
 		If cmbType.SelectedIndex = 0 Then
-			Afters = CustIncome - Insurance - PayTax
+			IncomeAfterTax = CustIncome - Insurance - PayTax
 		Else
-			Afters = CustIncome - PayTax
+			IncomeAfterTax = CustIncome - PayTax
 		End If
 
-		If Afters < 0 Then
-			Afters = 0
+		If IncomeAfterTax < 0 Then
+			IncomeAfterTax = 0
 		Else
-			Afters = Math.Round(Afters, 2)
+			IncomeAfterTax = Math.Round(IncomeAfterTax, 2)
 		End If
 
-		txtTax.Value = CDbl(PayTax)
-		txtIncomeAfterTax.Value = CDbl(Afters)
+		txtTax.Value = PayTax
+		txtIncomeAfterTax.Value = IncomeAfterTax
 
 	End Sub
 
