@@ -180,7 +180,7 @@ Partial Public Class frmMain
     ''' This field is Public and typed Object, so any code holding this form can read it or replace
     ''' its value with any type.
     ''' </summary>
-    Public strAccountSql As Object = ""
+    Public strAccountSql As String = ""
     ''' <summary>
     ''' -1 is not a valid ListView column index, since columns count from 0. A fresh form therefore
     ''' starts with no column recorded, and any check against a real column index fails until this

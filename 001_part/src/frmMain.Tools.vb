@@ -7,10 +7,6 @@ Imports System.Data.OleDb
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region " Windows 窗体设计器生成的代码 "
-
-#End Region
-
     Private Sub menuDelAccount_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuDelAccount.Click
         ' With no book selected, the method returns before asking for confirmation or touching the
         ' database.
@@ -20,7 +16,7 @@ Partial Public Class frmMain
         End If
 
         Dim clickedAction As MsgBoxResult
-        clickedAction = MsgBox("您是否确定要删除记帐本<" + imglistAccountBook.Text.ToString + ">？请注意原先属于该记帐本的所有帐务记录会随之被清除！", _
+        clickedAction = MsgBox("您是否确定要删除记帐本<" + imglistAccountBook.Text + ">？请注意原先属于该记帐本的所有帐务记录会随之被清除！", _
             MsgBoxStyle.YesNo, "确认删除")
 
         If clickedAction = MsgBoxResult.Yes Then
@@ -190,8 +186,7 @@ Partial Public Class frmMain
         Dim CheckUpdate As New CheckUpdate
         ' Release details are fetched only after a connection check passes; otherwise the user is
         ' simply told to try later.
-        Dim flag As Boolean = CheckUpdate.CanConnect()
-        If flag Then
+        If CheckUpdate.CanConnect() Then
             Dim ReleaseUpdate As String = CheckUpdate.GetReleaseUpdate()
             Dim ReleaseTime As String = CheckUpdate.GetReleaseTime()
             Dim ReleaseVersion As String = CheckUpdate.GetReleaseVersion()

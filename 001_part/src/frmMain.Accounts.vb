@@ -150,7 +150,7 @@ Partial Public Class frmMain
 
         Me.imglistAccountBook.Items.Clear()
 
-        ' This ORDER BY must stay equal to the one in initAccountBook2. Both lists then hold
+        ' This ORDER BY must stay equal to the one in initListBalance. Both lists then hold
         ' the same books at the same positions. Every handler that checks
         ' imglistAccountBook.SelectedIndex but reads listBalance.SelectedValue relies on that.
         Dim strSql As String
@@ -175,7 +175,7 @@ Partial Public Class frmMain
         readAccountBookSet.Close()
 
         '利用DataView, 将AccountBookId插入记帐本
-        initAccountBook2()
+        initListBalance()
 
         '如果根据AccountBookID找到了listBalance所指向的索引就写在这里
         '使帐本列表(imglistAccountBook)与记帐本选择(listBalance)同步
@@ -207,15 +207,15 @@ Partial Public Class frmMain
 
 #End Region
 
-#Region " initAccountBook2: 列出记帐本(listBalance) "
+#Region " initListBalance: 列出记帐本(listBalance) "
 
     ''' <summary>
-    ''' initAccountBook2: 列出记帐本(listBalance)
+    ''' initListBalance: 列出记帐本(listBalance)
     ''' </summary>
     ''' <remarks>
-    ''' initAccountBook2: 列出记帐本(listBalance)
+    ''' initListBalance: 列出记帐本(listBalance)
     ''' </remarks>
-    Private Sub initAccountBook2()
+    Private Sub initListBalance()
 
         Dim dvAccountBook As New DataView
 
@@ -772,15 +772,15 @@ Partial Public Class frmMain
 
 #End Region
 
-#Region " ibtnEditAccountBook_ItemClick1 帐本维护 "
+#Region " ibtnEditAccountBook_ItemClick 帐本维护 "
 
     ''' <summary>
-    ''' ibtnEditAccountBook_ItemClick1 帐本维护
+    ''' ibtnEditAccountBook_ItemClick 帐本维护
     ''' </summary>
     ''' <remarks>
-    ''' ibtnEditAccountBook_ItemClick1 帐本维护
+    ''' ibtnEditAccountBook_ItemClick 帐本维护
     ''' </remarks>
-    Private Sub ibtnEditAccountBook_ItemClick1(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ibtnEditAccountBook.ItemClick
+    Private Sub ibtnEditAccountBook_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles ibtnEditAccountBook.ItemClick
 
         Dim frm As New frmCreateAccountBook
 
@@ -838,7 +838,7 @@ Partial Public Class frmMain
     ''' <remarks>
     ''' btnEditType_Click,menuCreateAccountType_Click: 科目维护
     ''' </remarks>
-    Private Sub SimpleButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuCreateAccountType.Click, btnEditType.Click
+    Private Sub btnEditType_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuCreateAccountType.Click, btnEditType.Click
 
         Dim frm As New frmCreateType
 
