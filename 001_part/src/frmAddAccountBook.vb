@@ -20,9 +20,9 @@ Public Class frmAddAccountBook
     Public fltOut As Decimal = 0
     Public fltAccountBalance As Decimal = 0
 
-    Overloads Sub ShowDialog(ByVal Message As Integer)
+    Overloads Sub ShowDialog(ByVal AccountBookID As Integer)
         ' This must be set before the form is shown, because the Load handler reads it.
-        intAccountBookID = Message
+        intAccountBookID = AccountBookID
         Me.ShowDialog()
         System.Windows.Forms.Application.DoEvents()
     End Sub

@@ -30,10 +30,10 @@ Public Class frmAddAccountItem
     ''' The book ID must be set before ShowDialog, because Load runs inside it and reads
     ''' intAccountBookID.
     ''' </summary>
-    Public Overloads Sub ShowDialog(ByVal Message As Integer)
+    Public Overloads Sub ShowDialog(ByVal AccountBookID As Integer)
 
         '建立一个需要重载構造函數的窗體
-        intAccountBookID = Message
+        intAccountBookID = AccountBookID
         ShowDialog()
         System.Windows.Forms.Application.DoEvents()
 
@@ -49,7 +49,7 @@ Public Class frmAddAccountItem
 	''' </summary>
 	Private Sub frmAddAccountItem_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        dtAccountDate.DateTime = CType(Now.ToString, Date)
+        dtAccountDate.DateTime = Now.ToString
         '初始化Count值
         initTotalCount(intAccountBookID)
         '初始化费用类别
@@ -250,7 +250,7 @@ Public Class frmAddAccountItem
 
         strSQL = "Select * From AccountBook  Where AccountBookID = " & AccountBookID
 
-        oleReader = mdlCommon.doSQLReader(strSQL)
+        oleReader = mdlCommon.DoSQLReader(strSQL)
 
         If oleReader.Read() Then
 
@@ -312,9 +312,9 @@ Public Class frmAddAccountItem
 
 
     Private Sub btnEditAccountType_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEditAccountType.Click
-        Dim frmMsg As frmCreateType
-        frmMsg = New frmCreateType
-        frmMsg.ShowDialog()
+        Dim frmTemp As frmCreateType
+        frmTemp = New frmCreateType
+        frmTemp.ShowDialog()
         ' Reloads the types after the type editor closes, using the same flag.
         initAccountType(flag)
     End Sub

@@ -1,7 +1,7 @@
 Option Strict Off
 Option Explicit On
 Partial Class frmBalanceAccountBook
-#Region "Windows ¾Ö²¿ÀàÐÎ´úÂë "
+#Region "Windows 局部类形代码 "
 	Inherits System.Windows.Forms.Form
 
 	Public Sub New()

@@ -2,13 +2,13 @@ Public Class frmBalanceAccountBook
 
     Private Sub initAccountBook(ByVal listName As ListBox)
 
-        Dim dvDetailCodes As New DataView
+        Dim dvAccountBook As New DataView
 
         ' Only ledgers not yet locked are listed. Each list gets its own DataView, so selecting in
         ' one list does not move the selection in the others.
-        dvDetailCodes = CreateDataView("AccountBook", "Order by AccountBookID", "Where IsBalance = false")
+        dvAccountBook = CreateDataView("AccountBook", "Order by AccountBookID", "Where IsBalance = false")
         With listName
-            .DataSource = dvDetailCodes
+            .DataSource = dvAccountBook
             .DisplayMember = "AccountBookName"
             .ValueMember = "AccountBookID"
         End With
@@ -49,8 +49,8 @@ Public Class frmBalanceAccountBook
         End If
         If rdMethod1.Checked = True Then
 
-            Dim boolAdd As MsgBoxResult = MsgBox("您是否确定要结算该记帐本？您以后将不能再在该记帐本内进行记帐操作！", MsgBoxStyle.YesNo, "确认封帐")
-            Select Case boolAdd
+            Dim Msg As MsgBoxResult = MsgBox("您是否确定要结算该记帐本？您以后将不能再在该记帐本内进行记帐操作！", MsgBoxStyle.YesNo, "确认封帐")
+            Select Case Msg
                 Case MsgBoxResult.Yes
 
                     Dim frmTemp As New frmJieSuan
@@ -64,8 +64,8 @@ Public Class frmBalanceAccountBook
             rdMethod1.Checked = True
 
         ElseIf rdMethod2.Checked = True Then
-            Dim boolAdd As MsgBoxResult = MsgBox("您是否确定要结算该记帐本？您以后将不能再在该记帐本内进行记帐操作！", MsgBoxStyle.YesNo, "确认封帐")
-            Select Case boolAdd
+            Dim Msg As MsgBoxResult = MsgBox("您是否确定要结算该记帐本？您以后将不能再在该记帐本内进行记帐操作！", MsgBoxStyle.YesNo, "确认封帐")
+            Select Case Msg
                 Case MsgBoxResult.Yes
 
                     Dim frmTemp As New frmAddAccountBook
@@ -76,8 +76,8 @@ Public Class frmBalanceAccountBook
             listBalance.SelectedIndex = -1
             rdMethod1.Checked = True
         ElseIf rdMethod3.Checked = True Then
-            Dim boolAdd As MsgBoxResult = MsgBox("您是否确定要结算该记帐本？您以后将不能再在该记帐本内进行记帐操作！", MsgBoxStyle.YesNo, "确认封帐")
-            Select Case boolAdd
+            Dim Msg As MsgBoxResult = MsgBox("您是否确定要结算该记帐本？您以后将不能再在该记帐本内进行记帐操作！", MsgBoxStyle.YesNo, "确认封帐")
+            Select Case Msg
                 Case MsgBoxResult.Yes
                     Dim frmTemp As New frmAddAccountItem
                     frmTemp.ShowDialog(listBalance.SelectedValue)
@@ -115,9 +115,9 @@ Public Class frmBalanceAccountBook
             Exit Sub
         End If
 
-        Dim boolAdd As MsgBoxResult = MsgBox("您是否确定要将<" & listFrom.Text & ">中的费用记录合并至<" & listTo.Text & ">中？", _
+        Dim Msg As MsgBoxResult = MsgBox("您是否确定要将<" & listFrom.Text & ">中的费用记录合并至<" & listTo.Text & ">中？", _
                                                    MsgBoxStyle.YesNo, "确认添加")
-        If boolAdd = MsgBoxResult.Yes Then
+        If Msg = MsgBoxResult.Yes Then
 
             ' Moved records keep their old memo with a timestamp and the source name appended.
             ' Single quotes in the name are doubled for the SQL literal.

@@ -96,7 +96,7 @@ Public Class frmCreateAccountBook
         End If
 
         Dim m As MsgBoxResult
-        Dim strSQL As Object
+        Dim strSQL As String
         m = MsgBox("您是否确定要修改该记帐本信息？", MsgBoxStyle.YesNo, "确认修改")
         If m = MsgBoxResult.Yes Then
             ' Single quotes are doubled in name and memo; balance and ID go in unquoted as

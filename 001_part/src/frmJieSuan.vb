@@ -28,8 +28,8 @@ Public Class frmJieSuan
     ''' Sets the book ID before the base ShowDialog runs, because Load reads intAccountBookID.
     ''' Unlike the base method, this overload returns no DialogResult.
     ''' </summary>
-    Public Overloads Sub ShowDialog(ByVal Message As Integer)
-        intAccountBookID = Message
+    Public Overloads Sub ShowDialog(ByVal AccountBookID As Integer)
+        intAccountBookID = AccountBookID
 
         Me.ShowDialog()
 

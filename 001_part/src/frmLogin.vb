@@ -10,7 +10,7 @@ Public Class frmLogin
     End Sub
 
 
-    Private Sub btnOK_Click_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
+    Private Sub btnOK_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
 
         Dim strName As String
@@ -82,13 +82,13 @@ Public Class frmLogin
     End Sub
 
 
-    Private Sub frmMain_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
+    Private Sub frmLogin_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseDown
 
         mouse_offset = New Point(-e.X, -e.Y)
     End Sub
 
 
-    Private Sub frmMain_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
+    Private Sub frmLogin_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles MyBase.MouseMove
         If e.Button = MouseButtons.Left Then
             Dim mousePos As Point = MousePosition
             mousePos.Offset(mouse_offset.X, mouse_offset.Y)
@@ -104,7 +104,6 @@ Public Class frmLogin
                             ByVal intType As Short) As Boolean
         Dim frmStatus As New frmStatus
         frmStatus.Show("验证用户信息……")
-        Dim ds As New DataSet  '声明数据集
         Dim boolGet As Boolean  '是否找到匹配的用户名和密码
         Dim dr As OleDb.OleDbDataReader  '数据阅读器
         Dim strSql As String  '查询字符串
@@ -149,7 +148,6 @@ Public Class frmLogin
             MsgBox("数据库加载失败！", MsgBoxStyle.Critical + MsgBoxStyle.OKOnly, "无法验证用户")
             End  '强制退出
         End Try
-        ds.Dispose()
         frmStatus.Close()
 
         Return boolGet

@@ -20,8 +20,8 @@ Partial Public Class frmTotalCount
     ''' <summary>
     ''' Stores the book ID before showing, because the Load handler reads it while ShowDialog runs.
     ''' </summary>
-    Public Overloads Sub ShowDialog(ByVal Message As Integer)
-        intAccountBookID = Message
+    Public Overloads Sub ShowDialog(ByVal AccountBookID As Integer)
+        intAccountBookID = AccountBookID
         Me.ShowDialog()
         Application.DoEvents()
     End Sub
@@ -49,7 +49,7 @@ Partial Public Class frmTotalCount
         mdr = DoSQLReader(strSQL)
         ' With no AccountBook row the opening balance stays zero.
         If mdr.Read Then
-            fltAccountBalance = CDec(mdr("AccountBalance"))
+            fltAccountBalance = mdr("AccountBalance")
         End If
         mdr.Close()
         ' The final balance is opening plus income minus spending, for example 100 + 50 - 30 =
@@ -62,20 +62,20 @@ Partial Public Class frmTotalCount
         If mdr.Read Then
             ' MIN and MAX return NULL when the book has no entries, which leaves both dates empty.
             If Not mdr.IsDBNull(0) Then
-                minAccountDate = CStr(mdr("minAccountDate"))
+                minAccountDate = mdr("minAccountDate")
             End If
             If Not mdr.IsDBNull(1) Then
-                maxAccountDate = CStr(mdr("maxAccountDate"))
+                maxAccountDate = mdr("maxAccountDate")
             End If
         End If
         mdr.Close()
         With memoTotalCount
-            .Text = .Text & "起始时间：" & minAccountDate & "，截止时间：" & maxAccountDate & Chr(13) & Chr(10)
+            .Text = .Text & "起始时间：" & minAccountDate & "，截止时间：" & maxAccountDate & ControlChars.CrLf
             ' Math.Round defaults to banker's rounding, so 2.345 shows as 2.34.
-            .Text = .Text & "期初余额：￥" & CStr(Math.Round(fltAccountBalance, 2)) & Chr(13) & Chr(10)
-            .Text = .Text & "收入费用：￥" & CStr(Math.Round(fltIn, 2)) & Chr(13) & Chr(10)
-            .Text = .Text & "支出费用：￥" & CStr(Math.Round(fltOut, 2)) & Chr(13) & Chr(10)
-            .Text = .Text & "费用结算：￥" & CStr(Math.Round(fltTotal, 2)) & Chr(13) & Chr(10)
+            .Text = .Text & "期初余额：￥" & Math.Round(fltAccountBalance, 2) & ControlChars.CrLf
+            .Text = .Text & "收入费用：￥" & Math.Round(fltIn, 2) & ControlChars.CrLf
+            .Text = .Text & "支出费用：￥" & Math.Round(fltOut, 2) & ControlChars.CrLf
+            .Text = .Text & "费用结算：￥" & Math.Round(fltTotal, 2) & ControlChars.CrLf
         End With
     End Sub
 

@@ -23,10 +23,10 @@ Public Class frmTurboSearch
     '----------------------------------------------------------------------------------------------------------------------
     Private Sub initAccountDetail(ByVal strSql As String)
         frmStatus.Show("数据读取中……")
-        Dim dbIn, dbOut, dbThisMonth As Decimal
+        Dim dbIn, dbOut, dbBalance As Decimal
         dbIn = 0
         dbOut = 0
-        dbThisMonth = 0
+        dbBalance = 0
         lvAccount.Items.Clear()
         '打开数据表
         Dim dataRow As System.Data.OleDb.OleDbDataReader
@@ -60,12 +60,12 @@ Public Class frmTurboSearch
                 dbOut = dbOut + dataRow.Item("AccountSum")
             End If
         End While
-        dbThisMonth = dbIn - dbOut
+        dbBalance = dbIn - dbOut
         '关闭数据表
         dataRow.Close()
         '显示结果
         frmStatus.Hide()
-        MessageBox.Show("收入费用：￥" & Format(dbIn, "0.00") & vbCrLf & "支出费用：￥" & Format(dbOut, "0.00") & vbCrLf & vbCrLf & "费用结算：￥" & Format(dbThisMonth, "0.00"))
+        MessageBox.Show("收入费用：￥" & Format(dbIn, "0.00") & vbCrLf & "支出费用：￥" & Format(dbOut, "0.00") & vbCrLf & vbCrLf & "费用结算：￥" & Format(dbBalance, "0.00"))
 
     End Sub
     '----------------------------------------------------------------------------------------------------------------------
