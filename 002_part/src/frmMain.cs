@@ -32,7 +32,7 @@ namespace 购房按揭计算
 			// finalizer.
 			if (disposing)
 			{
-				if (! (components == null))
+				if (components != null)
 				{
 					components.Dispose();
 				}
@@ -501,25 +501,25 @@ namespace 购房按揭计算
 				}
 			}
 		}
-		internal virtual Button btnCoun1t
+		internal virtual Button btnCount1
 		{
 			get
 			{
-				return _btnCoun1t;
+				return _btnCount1;
 			}
 			set
 			{
-				if (_btnCoun1t != null)
+				if (_btnCount1 != null)
 				{
 					// Unhooks the handler from the old button before the field is replaced.
 					// Without this, reassigning the property would leave the old button still
 					// calling this form and could wire the handler twice.
-					_btnCoun1t.Click -= new System.EventHandler(this.btnCoun1t_Click);
+					_btnCount1.Click -= new System.EventHandler(this.btnCount1_Click);
 				}
-				_btnCoun1t = value;
-				if (_btnCoun1t != null)
+				_btnCount1 = value;
+				if (_btnCount1 != null)
 				{
-					_btnCoun1t.Click += new System.EventHandler(this.btnCoun1t_Click);
+					_btnCount1.Click += new System.EventHandler(this.btnCount1_Click);
 				}
 			}
 		}
@@ -890,7 +890,7 @@ namespace 购房按揭计算
 		private Compona.Windows.Forms.CurrencyEditControl _txtPrice;
 		private Compona.Windows.Forms.DecimalEditControl _txtArea;
 		private Label _Label1;
-		private Button _btnCoun1t;
+		private Button _btnCount1;
 		private Label _Label7;
 		private GroupBox _GroupBox2;
 		private Button _btnCancle2;
@@ -910,7 +910,7 @@ namespace 购房按揭计算
 			System.Resources.ResourceManager resources = new System.Resources.ResourceManager(typeof(frmMain));
 			this.DocumentContainer1 = new TD.SandDock.DocumentContainer();
 			this.DockControl1 = new TD.SandDock.DockControl();
-			this.btnCoun1t = new System.Windows.Forms.Button();
+			this.btnCount1 = new System.Windows.Forms.Button();
 			this.GroupBox3 = new System.Windows.Forms.GroupBox();
 			this.txtHouseTotal = new Compona.Windows.Forms.CurrencyEditControl();
 			this.Label5 = new System.Windows.Forms.Label();
@@ -984,7 +984,7 @@ namespace 购房按揭计算
 			//
 			this.DockControl1.Closable = false;
 			this.DockControl1.Controls.Add(this.Label17);
-			this.DockControl1.Controls.Add(this.btnCoun1t);
+			this.DockControl1.Controls.Add(this.btnCount1);
 			this.DockControl1.Controls.Add(this.GroupBox3);
 			this.DockControl1.Controls.Add(this.GroupBox2);
 			this.DockControl1.Controls.Add(this.GroupBox1);
@@ -996,14 +996,14 @@ namespace 购房按揭计算
 			this.DockControl1.TabIndex = 0;
 			this.DockControl1.Text = "按揭贷款";
 			//
-			//btnCoun1t
+			//btnCount1
 			//
-			this.btnCoun1t.FlatStyle = System.Windows.Forms.FlatStyle.Flat;
-			this.btnCoun1t.Location = new System.Drawing.Point(48, 320);
-			this.btnCoun1t.Name = "btnCoun1t";
-			this.btnCoun1t.Size = new System.Drawing.Size(72, 24);
-			this.btnCoun1t.TabIndex = 1;
-			this.btnCoun1t.Text = "计  算";
+			this.btnCount1.FlatStyle = System.Windows.Forms.FlatStyle.Flat;
+			this.btnCount1.Location = new System.Drawing.Point(48, 320);
+			this.btnCount1.Name = "btnCount1";
+			this.btnCount1.Size = new System.Drawing.Size(72, 24);
+			this.btnCount1.TabIndex = 1;
+			this.btnCount1.Text = "计  算";
 			//
 			//GroupBox3
 			//
@@ -1838,7 +1838,7 @@ namespace 购房按揭计算
 			System.Windows.Forms.Application.Run(new frmMain());
 		}
 
-		private void btnCoun1t_Click(object sender, System.EventArgs e)
+		private void btnCount1_Click(object sender, System.EventArgs e)
 		{
 			// Both inputs must be non-zero before computing. A zero price or area would make every
 			// result zero, and an emptied field shows its NullString, which counts as empty.
@@ -1891,7 +1891,7 @@ namespace 购房按揭计算
 			// instalment is about 0.0042 / 0.3952 × 100000 ≈ 1062.8. The rate is never zero here,
 			// so the denominator stays non-zero, and n is at least 24 because the shortest list
 			// item is 2 years.
-			MonthPay = (decimal) (MonthRate / (1 - 1 / Math.Pow(1 + MonthRate, System.Convert.ToDouble(Month))) * Convert.ToDouble(LoanTotal));
+			MonthPay = (decimal) (MonthRate / (1 - 1 / Math.Pow(1 + MonthRate, Month)) * Convert.ToDouble(LoanTotal));
 			// Total repaid is the rounded-per-month instalment times the month count, and interest
 			// is whatever exceeds the loan. Both follow from MonthPay, so they must be computed
 			// after it.
@@ -1970,37 +1970,37 @@ namespace 购房按揭计算
 				this.txtYear.Focus();
 				return ;
 			}
-			decimal PFirstpay;
+			decimal PMonthSave;
 			decimal PMonthpay;
 			decimal PNowprice;
-			decimal PTotalpay;
-			decimal PYearpay;
+			decimal PFirstPayTotal;
+			decimal PFirstPayPercent;
 			decimal RatePercent;
-			decimal YearRate;
+			decimal RisePercent;
 			short PlanYear = short.Parse(this.txtPlanYear.Text);
 			PNowprice = decimal.Parse(this.txtNowPrice.Text);
 			// The percent controls show the number followed by " %". Only "%" is removed here, and
 			// the remaining text is parsed as a number of percent, so 30 % becomes 30 and is
 			// divided by 100 later.
-			PYearpay = decimal.Parse(this.txtPlanFirstPay.Text.ToString().Replace("%", ""));
-			YearRate = decimal.Parse(this.txtRisePercent.Text.ToString().Replace("%", ""));
-			RatePercent = decimal.Parse(this.txtRate.Text.ToString().Replace("%", ""));
+			PFirstPayPercent = decimal.Parse(this.txtPlanFirstPay.Text.Replace("%", ""));
+			RisePercent = decimal.Parse(this.txtRisePercent.Text.Replace("%", ""));
+			RatePercent = decimal.Parse(this.txtRate.Text.Replace("%", ""));
 			short PYear = short.Parse(this.txtYear.Text);
 			string TextMsg = "";
 			// Monthly saving: the down-payment target (current price × share) spread over the
 			// PlanYear × 12 months. For example, a price of 500000 with a 30 % share and 5 years
 			// gives 150000 / 60 = 2500.
-			PFirstpay = (decimal) (Convert.ToDouble( (PNowprice * PYearpay / 100 / 12)) / PlanYear);
+			PMonthSave = (decimal) (Convert.ToDouble( (PNowprice * PFirstPayPercent / 100 / 12)) / PlanYear);
 			// Later instalment: the loaned part of today's price, (1 - share) × price, is grown by
-			// the expected yearly rise, (1 + YearRate)^(PlanYear - 1). It is then run through the
+			// the expected yearly rise, (1 + RisePercent)^(PlanYear - 1). It is then run through the
 			// annuity formula with the monthly rate RatePercent / 1200 over 12 × PYear months. A
 			// rate of zero is rejected above, so the final denominator is non-zero.
-			PMonthpay = (decimal) (Convert.ToDouble(((1 - (PYearpay / 100)) * PNowprice)) * Math.Pow(Convert.ToDouble(1 + (YearRate / 100)), (double) (PlanYear - 1)) * Convert.ToDouble((RatePercent / 1200)) * Math.Pow(Convert.ToDouble(1 + (RatePercent / 1200)), (double) (12 * PYear)) / (Math.Pow(Convert.ToDouble(1 + (RatePercent / 1200)), (double) (12 * PYear)) - 1));
+			PMonthpay = (decimal) (Convert.ToDouble(((1 - (PFirstPayPercent / 100)) * PNowprice)) * Math.Pow(Convert.ToDouble(1 + (RisePercent / 100)), PlanYear - 1) * Convert.ToDouble((RatePercent / 1200)) * Math.Pow(Convert.ToDouble(1 + (RatePercent / 1200)), 12 * PYear) / (Math.Pow(Convert.ToDouble(1 + (RatePercent / 1200)), 12 * PYear) - 1));
 			// The down payment shown is taken on today's price, not on a grown price.
-			PTotalpay = PYearpay / 100 * PNowprice;
-			TextMsg = TextMsg + "    为了达到自己的目标，从现在起您每月应存下" + Math.Round((PFirstpay), 2) + "元。\r\n\r\n";
-			TextMsg = TextMsg + "    " + Convert.ToInt16((PlanYear)) + "年后您的资金额就能达到贷款买房子需要支付的首期额" + Math.Round((PTotalpay), 2) + "元啦！ \r\n\r\n";
-			TextMsg = TextMsg + "    若申请贷款购买目前的房子，您每月的贷款还款额应为" + Math.Round((PMonthpay), 2) + "元。 \r\n\r\n";
+			PFirstPayTotal = PFirstPayPercent / 100 * PNowprice;
+			TextMsg = TextMsg + "    为了达到自己的目标，从现在起您每月应存下" + Math.Round(PMonthSave, 2) + "元。\r\n\r\n";
+			TextMsg = TextMsg + "    " + PlanYear + "年后您的资金额就能达到贷款买房子需要支付的首期额" + Math.Round(PFirstPayTotal, 2) + "元啦！ \r\n\r\n";
+			TextMsg = TextMsg + "    若申请贷款购买目前的房子，您每月的贷款还款额应为" + Math.Round(PMonthpay, 2) + "元。 \r\n\r\n";
 			TextMsg = TextMsg + "    为了您理想中的家园，加油哦^_^";
 			this.txtResult.Text = TextMsg;
 		}

@@ -46,7 +46,7 @@ namespace House.Tests
         public void Mortgage_FillsTotalLoanDownPaymentInstalmentRepaidAndInterest()
         {
             Mortgage("5000", "100", "7成", "20年(240期)");
-            Press("btnCoun1t");
+            Press("btnCount1");
             Assert.Equal(Money(500000), Shown("txtHouseTotal"));
             Assert.Equal(Money(350000), Shown("txtLoanTotal"));
             Assert.Equal(Money(150000), Shown("txtFirstPay"));
@@ -62,7 +62,7 @@ namespace House.Tests
         public void Mortgage_RateSwitchesAtSixYears(string term, int months, double yearRate)
         {
             Mortgage("1000", "125", "8成", term);      // a loan of 100000
-            Press("btnCoun1t");
+            Press("btnCount1");
             double r = yearRate / 12;
             Assert.Equal(Money(r / (1 - 1 / Math.Pow(1 + r, months)) * 100000), Shown("txtMonthPay"));
         }
@@ -71,7 +71,7 @@ namespace House.Tests
         public void Mortgage_TakesAFractionalArea()
         {
             Mortgage("4000", "87.5", "5成", "10年(120期)");
-            Assert.Null(MessageBoxes.Answer(() => Press("btnCoun1t"), wanted: false));
+            Assert.Null(MessageBoxes.Answer(() => Press("btnCount1"), wanted: false));
             Assert.Equal(Money(350000), Shown("txtHouseTotal"));
             Assert.Equal(Money(175000), Shown("txtLoanTotal"));
         }
@@ -83,7 +83,7 @@ namespace House.Tests
         public void Mortgage_WithoutPriceOrArea_AsksForIt(string price, string area, string message)
         {
             Mortgage(price, area, "8成", "10年(120期)");
-            Assert.Equal(message, MessageBoxes.Answer(() => Press("btnCoun1t")));
+            Assert.Equal(message, MessageBoxes.Answer(() => Press("btnCount1")));
             Assert.Equal(Money(0), Shown("txtHouseTotal"));
         }
 
@@ -91,7 +91,7 @@ namespace House.Tests
         public void Mortgage_CancelResetsInputsAndResults()
         {
             Mortgage("5000", "100", "7成", "20年(240期)");
-            Press("btnCoun1t");
+            Press("btnCount1");
             Press("btnCancle1");
             foreach (var box in new[] { "txtPrice", "txtArea", "txtHouseTotal", "txtLoanTotal", "txtFirstPay", "txtMonthPay", "txtTotalPay", "txtAccrual" })
                 Assert.Equal(Money(0), Shown(box));
