@@ -50,13 +50,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_DocumentContainer1 != null)
-				{
-				}
 				_DocumentContainer1 = value;
-				if (_DocumentContainer1 != null)
-				{
-				}
 			}
 		}
 		internal virtual TD.SandDock.DockControl DockControl1
@@ -67,13 +61,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_DockControl1 != null)
-				{
-				}
 				_DockControl1 = value;
-				if (_DockControl1 != null)
-				{
-				}
 			}
 		}
 		internal virtual GroupBox GroupBox1
@@ -84,13 +72,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_GroupBox1 != null)
-				{
-				}
 				_GroupBox1 = value;
-				if (_GroupBox1 != null)
-				{
-				}
 			}
 		}
 		internal virtual GroupBox GroupBox2
@@ -101,13 +83,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_GroupBox2 != null)
-				{
-				}
 				_GroupBox2 = value;
-				if (_GroupBox2 != null)
-				{
-				}
 			}
 		}
 		internal virtual PictureBox PictureBox1
@@ -118,13 +94,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_PictureBox1 != null)
-				{
-				}
 				_PictureBox1 = value;
-				if (_PictureBox1 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label1
@@ -135,13 +105,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label1 != null)
-				{
-				}
 				_Label1 = value;
-				if (_Label1 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label2
@@ -152,13 +116,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label2 != null)
-				{
-				}
 				_Label2 = value;
-				if (_Label2 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label3
@@ -169,13 +127,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label3 != null)
-				{
-				}
 				_Label3 = value;
-				if (_Label3 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label4
@@ -186,13 +138,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label4 != null)
-				{
-				}
 				_Label4 = value;
-				if (_Label4 != null)
-				{
-				}
 			}
 		}
 		internal virtual GroupBox GroupBox3
@@ -203,13 +149,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_GroupBox3 != null)
-				{
-				}
 				_GroupBox3 = value;
-				if (_GroupBox3 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label5
@@ -220,13 +160,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label5 != null)
-				{
-				}
 				_Label5 = value;
-				if (_Label5 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label6
@@ -237,13 +171,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label6 != null)
-				{
-				}
 				_Label6 = value;
-				if (_Label6 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label7
@@ -254,13 +182,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label7 != null)
-				{
-				}
 				_Label7 = value;
-				if (_Label7 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label8
@@ -271,13 +193,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label8 != null)
-				{
-				}
 				_Label8 = value;
-				if (_Label8 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label9
@@ -288,13 +204,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label9 != null)
-				{
-				}
 				_Label9 = value;
-				if (_Label9 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label10
@@ -305,13 +215,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label10 != null)
-				{
-				}
 				_Label10 = value;
-				if (_Label10 != null)
-				{
-				}
 			}
 		}
 		internal virtual DockControl DockControl2
@@ -322,13 +226,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_DockControl2 != null)
-				{
-				}
 				_DockControl2 = value;
-				if (_DockControl2 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label11
@@ -339,13 +237,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label11 != null)
-				{
-				}
 				_Label11 = value;
-				if (_Label11 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label12
@@ -356,13 +248,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label12 != null)
-				{
-				}
 				_Label12 = value;
-				if (_Label12 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label13
@@ -373,13 +259,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label13 != null)
-				{
-				}
 				_Label13 = value;
-				if (_Label13 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label14
@@ -390,13 +270,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label14 != null)
-				{
-				}
 				_Label14 = value;
-				if (_Label14 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label15
@@ -407,13 +281,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label15 != null)
-				{
-				}
 				_Label15 = value;
-				if (_Label15 != null)
-				{
-				}
 			}
 		}
 		internal virtual Label Label16
@@ -424,13 +292,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label16 != null)
-				{
-				}
 				_Label16 = value;
-				if (_Label16 != null)
-				{
-				}
 			}
 		}
 		internal virtual GroupBox GroupBox4
@@ -441,13 +303,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_GroupBox4 != null)
-				{
-				}
 				_GroupBox4 = value;
-				if (_GroupBox4 != null)
-				{
-				}
 			}
 		}
 		internal virtual GroupBox GroupBox5
@@ -458,13 +314,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_GroupBox5 != null)
-				{
-				}
 				_GroupBox5 = value;
-				if (_GroupBox5 != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.CurrencyEditControl txtPrice
@@ -475,13 +325,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtPrice != null)
-				{
-				}
 				_txtPrice = value;
-				if (_txtPrice != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.DecimalEditControl txtArea
@@ -492,13 +336,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtArea != null)
-				{
-				}
 				_txtArea = value;
-				if (_txtArea != null)
-				{
-				}
 			}
 		}
 		internal virtual Button btnCount1
@@ -531,13 +369,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtHouseTotal != null)
-				{
-				}
 				_txtHouseTotal = value;
-				if (_txtHouseTotal != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.CurrencyEditControl txtLoanTotal
@@ -548,13 +380,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtLoanTotal != null)
-				{
-				}
 				_txtLoanTotal = value;
-				if (_txtLoanTotal != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.CurrencyEditControl txtFirstPay
@@ -565,13 +391,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtFirstPay != null)
-				{
-				}
 				_txtFirstPay = value;
-				if (_txtFirstPay != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.CurrencyEditControl txtMonthPay
@@ -582,13 +402,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtMonthPay != null)
-				{
-				}
 				_txtMonthPay = value;
-				if (_txtMonthPay != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.CurrencyEditControl txtAccrual
@@ -599,13 +413,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtAccrual != null)
-				{
-				}
 				_txtAccrual = value;
-				if (_txtAccrual != null)
-				{
-				}
 			}
 		}
 		internal virtual Button btnCancle1
@@ -654,13 +462,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtResult != null)
-				{
-				}
 				_txtResult = value;
-				if (_txtResult != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.PercentEditControl txtRate
@@ -671,13 +473,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtRate != null)
-				{
-				}
 				_txtRate = value;
-				if (_txtRate != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.CurrencyEditControl txtNowPrice
@@ -688,13 +484,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtNowPrice != null)
-				{
-				}
 				_txtNowPrice = value;
-				if (_txtNowPrice != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.IntegerEditControl txtPlanYear
@@ -705,13 +495,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtPlanYear != null)
-				{
-				}
 				_txtPlanYear = value;
-				if (_txtPlanYear != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.PercentEditControl txtRisePercent
@@ -722,13 +506,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtRisePercent != null)
-				{
-				}
 				_txtRisePercent = value;
-				if (_txtRisePercent != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.IntegerEditControl txtYear
@@ -739,13 +517,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtYear != null)
-				{
-				}
 				_txtYear = value;
-				if (_txtYear != null)
-				{
-				}
 			}
 		}
 		internal virtual Button btnCancle2
@@ -775,13 +547,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_cmbPercent != null)
-				{
-				}
 				_cmbPercent = value;
-				if (_cmbPercent != null)
-				{
-				}
 			}
 		}
 		internal virtual ComboBoxEdit cmbYear
@@ -792,13 +558,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_cmbYear != null)
-				{
-				}
 				_cmbYear = value;
-				if (_cmbYear != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.CurrencyEditControl txtTotalPay
@@ -809,13 +569,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtTotalPay != null)
-				{
-				}
 				_txtTotalPay = value;
-				if (_txtTotalPay != null)
-				{
-				}
 			}
 		}
 		internal virtual Compona.Windows.Forms.PercentEditControl txtPlanFirstPay
@@ -826,13 +580,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_txtPlanFirstPay != null)
-				{
-				}
 				_txtPlanFirstPay = value;
-				if (_txtPlanFirstPay != null)
-				{
-				}
 			}
 		}
 		internal virtual System.Windows.Forms.Label Label17
@@ -843,13 +591,7 @@ namespace 购房按揭计算
 			}
 			set
 			{
-				if (_Label17 != null)
-				{
-				}
 				_Label17 = value;
-				if (_Label17 != null)
-				{
-				}
 			}
 		}
 
