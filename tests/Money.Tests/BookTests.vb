@@ -1,6 +1,6 @@
 Imports 个人理财
 
-''' <summary>Issue 5: the account book jobs, run from the main window through the program's own dialogs.</summary>
+''' <summary>The account book jobs, run from the main window through the program's own dialogs.</summary>
 Public Class BookTests
     ' Book 1 (日常记帐本): opening balance 100, income 50, expense 30; book 2 (旅行): open, empty.
     Private Const Sums As String = "UPDATE AccountBook SET AccountBalance = 100"

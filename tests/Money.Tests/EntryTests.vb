@@ -1,7 +1,7 @@
 Imports DevExpress.XtraEditors.Controls
 Imports 个人理财
 
-''' <summary>Issue 4: entries (new, edit, delete, quick and advanced search) through the program's own forms.</summary>
+''' <summary>Entries (new, edit, delete, quick and advanced search) through the program's own forms.</summary>
 Public Class EntryTests
     ' Types (Money.sql): 1 工资, 2 奖金 income; 4 餐饮, 5 交通, 9 其他支出 expense. Book 2 旅行.
     Private Const Travel As String = "INSERT INTO AccountBook(AccountBookName, IsBalance) VALUES ('旅行', 0)"

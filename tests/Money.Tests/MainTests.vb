@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Linq
 Imports 个人理财
 
-''' <summary>Start, login and the main window (issue 3).</summary>
+''' <summary>Start, login and the main window.</summary>
 Public Class MainTests
     Private Shared Function Said() As String()
         Return Ui.Messages.Where(Function(m) m <> "用户登录").ToArray()

@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports 个人理财
 
 ''' <summary>
-''' Issue 7: the Data, Tools and Help menu jobs, clicked in the main menu. The programs the menus
+''' The Data, Tools and Help menu jobs, clicked in the main menu. The programs the menus
 ''' start by name (explorer.exe, msinfo32.exe, Help.exe) are replaced first on PATH by recorders
 ''' that write their name and arguments to started.txt.
 ''' </summary>

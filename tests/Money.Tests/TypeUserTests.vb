@@ -2,7 +2,7 @@ Imports System.IO
 Imports DevExpress.XtraEditors.Controls
 Imports 个人理财
 
-''' <summary>Issue 6: expense types, the user account and the paint style, run from the main window.</summary>
+''' <summary>Expense types, the user account and the paint style, run from the main window.</summary>
 Public Class TypeUserTests
     Private Const Entries As String = "INSERT INTO Account(AccountDate, AccountSum, AccountMemo, TypeID, AccountBookID) VALUES ('2025-01-05', 50, '薪', 1, 1), ('2025-03-09', 30, '车', 5, 1), ('2025-03-10', 20, '饭', 4, 1)"
 
